@@ -61,7 +61,7 @@ Public Class Page_Info
             If mysocket.Connected = False Then
                 Return "Unable to connect to host: " + sPathName
             Else
-                mysocket.Send(sendBytes, sendBytes.Length, PritaZa.None)
+                mysocket.Send(sendBytes, sendBytes.Length, SocketFlags.None)
                 bytesReceived = mysocket.Receive(recvBytes, recvBytes.Length, 0)
                 sHTML = "HTML from " + sServer + "(" + ipadd.ToString + "):" + vbCrLf
                 sHTML = sHTML + asciiEncoding.GetString(recvBytes, 0, bytesReceived)

@@ -59,7 +59,7 @@ Public Class Source
             If mysocket.Connected = False Then
                 Return "Unable to connect to host: " + sPathName
             Else
-                mysocket.Send(sendBytes, sendBytes.Length, PritaZa.None)
+                mysocket.Send(sendBytes, sendBytes.Length, SocketFlags.None)
                 bytesReceived = mysocket.Receive(recvBytes, recvBytes.Length, 0)
                 sHTML = "HTML from " + sServer + "(" + ipadd.ToString + "):" + vbCrLf
                 ' ASCII decoding turns every byte above 127 into "?", and each chunk is decoded

@@ -162,7 +162,7 @@ Public Class frmHistory
         System.Runtime.InteropServices.Marshal.ReleaseComObject(shl)
     End Sub
 
-    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
             frmMain.wb.Navigate(ListBox1.SelectedItem)
     End Sub
 End Class

@@ -708,7 +708,7 @@ Partial Public Class frmMain
         'Opens next page in history. When the user clicks 'forward'
         wb.GoForward()
     End Sub
-    Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
+    Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click, RefreshToolStripMenuItem1.Click
         'Reload the page by calling the refresh function from WebBrowser[wb]
         wb.Refresh()
     End Sub

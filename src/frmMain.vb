@@ -150,11 +150,11 @@ Partial Public Class frmMain
             End If
 
 
+            newTab.Controls.Add(browser)
             TabControl1.TabPages.Add(newTab)
             TabControl1.SelectedTab = newTab
             newTab.Text = "Main"
 
-            newTab.Controls.Add(browser)
             TabControl1.SelectedTab = newTab
             LoadBookmarks()
 

@@ -116,10 +116,10 @@ Partial Public Class frmPrivite
 
             End If
 
+            tabp.Controls.Add(tabb)
             TabControl1.TabPages.Add(tabp)
             TabControl1.SelectedTab = tabp
             tabp.Text = "Main"
-            tabp.Controls.Add(tabb)
             TabControl1.SelectedTab = tabp
 
             LoadBookmarks()

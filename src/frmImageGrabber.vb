@@ -19,7 +19,7 @@ Public Class frmImageGrabber
                 Dim name() As String = Split(wDoc.Images(r).GetAttribute("src"), "/")
                 ' Files are named by image index, so skipped images leave gaps, for example
                 ' Image0.jpg followed by Image2.jpg. The src name is only shown in the label.
-                img.Save(txtPath.Text & "\Image" & r & ".jpg", ImageFormat.Jpeg)
+                img.Save(IO.Path.Combine(txtPath.Text, "Image" & r & ".jpg"), ImageFormat.Jpeg)
                 lblStatus.Text = "Saving " & name(UBound(name)).ToString & "..."
             End If
             pBar.Value = r

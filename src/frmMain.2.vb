@@ -23,6 +23,7 @@ Partial Public Class frmMain
                     e.Cancel = True
                     Dim dld As New frmDownload()
                     dld.DLURL = e.Url.ToString()
+                    dld.ShowDialog(Me)
                     ' Leaving here means a matched download skips both the pop-up blocker and the
                     ' new-tab logic below.
                     Exit Sub

@@ -26,7 +26,7 @@ Partial Public Class frmMain
     ''' Every tab assigns its new browser to this field. Only the browser held here raises the
     ''' Handles wb events below.
     ''' </summary>
-    Public WithEvents wb As PritaZa.exBrowser
+    Public WithEvents wb As New PritaZa.exBrowser
     Public WithEvents oDoc As HtmlDocument
 
     Private Sub ChangeIcon()

@@ -10,6 +10,7 @@ Partial Public Class frmPrivite
                     e.Cancel = True
                     Dim frm As New frmDownload
                     frm.DLURL = e.Url.ToString
+                    frm.ShowDialog(Me)
                     Exit Sub
                 End If
 

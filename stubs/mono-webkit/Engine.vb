@@ -20,11 +20,13 @@ Namespace Mono.WebKit
         Private pending As String
         Private entry As Integer
         Private serial As Integer
+        Private shut As Boolean
         Private WithEvents timer As New System.Windows.Forms.Timer With {.Interval = 1}
 
         Public Event LoadStarted As LoadStartedEventHandler
         Public Event LoadCommited As LoadCommitedEventHandler
         Public Event LoadFinished As LoadFinishedEventHandler
+        Public Event StatusChanged As StatusChangedEventHandler
 
         Public Function Load(handle As IntPtr, width As Integer, height As Integer) As Boolean
             Return True
@@ -51,6 +53,8 @@ Namespace Mono.WebKit
             ElseIf Not url.Contains(":") Then
                 url = "http://" & url
             End If
+            ' An address that is no address at all fails to load, as any failed load does.
+            If Not Uri.TryCreate(url, UriKind.Absolute, Nothing) Then url = "about:neterror"
             Start(url, -1)
         End Sub
 
@@ -68,6 +72,7 @@ Namespace Mono.WebKit
 
         Private Sub Run(sender As Object, e As EventArgs) Handles timer.Tick
             timer.Stop()
+            If shut Then Return
             Dim url = pending, mine = serial
             If url IsNot Nothing Then RaiseEvent LoadStarted(Me, New LoadStartedEventArgs(url, ""))
             If mine <> serial Then Return ' the Navigating handler asked for another address
@@ -86,12 +91,13 @@ Namespace Mono.WebKit
             End If
             RaiseEvent LoadCommited(Me, New LoadCommitedEventArgs(url))
             RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(url))
+            RaiseEvent StatusChanged(Me, New StatusChangedEventArgs("Done", 0))
         End Sub
 
         Private Shared Function Fetch(url As String) As String
             Try
                 Dim address As New Uri(url)
-                If address.Scheme = "about" Then Return ""
+                If address.Scheme = "about" Then Return If(address.AbsolutePath = "blank", "", Canceled)
                 If address.IsFile Then Return File.ReadAllText(address.LocalPath)
                 Using client As New WebClient With {.Encoding = Text.Encoding.UTF8}
                     Return client.DownloadString(address)
@@ -100,6 +106,11 @@ Namespace Mono.WebKit
                 Return Canceled
             End Try
         End Function
+
+        ' The control is disposed: no more loads or events.
+        Public Sub Shutdown()
+            shut = True
+        End Sub
 
         Public Sub [Stop]() Implements INavigation.Stop
             pending = Nothing

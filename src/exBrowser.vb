@@ -1,7 +1,9 @@
 ''' <summary>
 ''' The browser control in each tab. It is a WebBrowser that also raises its navigating and
 ''' new-window requests with the address as text, and hands the handlers' Cancel back to the
-''' control.
+''' control. Once a document has completed it raises DocumentTitleChanged, CanGoBackChanged and
+''' CanGoForwardChanged itself, as Mono's WebBrowser never does, so the windows' title, tab and
+''' Back and Forward buttons follow the page.
 ''' </summary>
 Public Class exBrowser
     Inherits WebBrowser
@@ -33,6 +35,13 @@ Public Class exBrowser
         MyBase.OnNavigating(e)
         ' Stop hands the cancel on to an engine that does not read e.Cancel.
         If e.Cancel Then [Stop]()
+    End Sub
+
+    Protected Overrides Sub OnDocumentCompleted(ByVal e As WebBrowserDocumentCompletedEventArgs)
+        MyBase.OnDocumentCompleted(e)
+        OnDocumentTitleChanged(EventArgs.Empty)
+        OnCanGoBackChanged(EventArgs.Empty)
+        OnCanGoForwardChanged(EventArgs.Empty)
     End Sub
 
     ''' <summary>

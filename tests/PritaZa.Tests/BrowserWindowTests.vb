@@ -6,7 +6,8 @@ Public Class BrowserWindowTests
         OnUI(Sub()
                  Dim main As frmMain = StartMain(Sub() Settings.BookmarksMenu.Add("http://saved.example/"))
                  Assert.Equal(1, main.TabControl1.TabPages.Count)
-                 Assert.Equal("Main", main.TabControl1.TabPages(0).Text)
+                 ' The main tab is named after the page it settled on, the error page.
+                 Assert.Equal("Page Not Found", main.TabControl1.TabPages(0).Text)
                  Assert.Contains(main.BookmarksToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = "http://saved.example/")
              End Sub)
     End Sub
@@ -18,7 +19,7 @@ Public Class BrowserWindowTests
                  main.NewTabToolStripMenuItem.PerformClick()
                  WaitFor(Function() main.ComboBox1.Text.EndsWith("tab.htm"), "a new tab opens tab.htm")
                  main.AddTabToolStripMenuItem.PerformClick()
-                 Assert.Equal({"Main", "Untitled", "Untitled"}, main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
+                 Assert.Equal({"Page Not Found", "New Tab", "Untitled"}, main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
                  Dim r As Rectangle = main.TabControl1.GetTabRect(1)
                  Raise(main.TabControl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.Left + 20, r.Top + 9, 0))
                  Assert.Equal(3, main.TabControl1.TabPages.Count)

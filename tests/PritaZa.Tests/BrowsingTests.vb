@@ -45,6 +45,22 @@ Public Class BrowsingTests
     End Sub
 
     <Fact>
+    Public Sub SettingsKeepTheirValuesThroughThePageLoadsSave()
+        OnUI(Sub()
+                 Dim main As frmMain = StartMain()
+                 Load(main, "http://saved.example/", "Saved")
+                 main.TextBox1.Text = "puppies"
+                 Raise(main.TextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                 WaitFor(Function() Requests.Any(Function(r) r.StartsWith("http://www.google.com/search?") AndAlso r.EndsWith("&q=puppies")), "the default engine gets the search")
+                 WaitFor(Function() main.ComboBox1.Text.StartsWith("http://www.google.com/"))
+                 Load(main, "http://saved.example/", "Saved")
+                 main.tsMnuAddBookmarks.PerformClick()
+                 Settings.Reload()
+                 Assert.Contains("http://saved.example/", Settings.BookmarksMenu.Cast(Of String))
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ABookmarkOpensItsPage()
         OnUI(Sub()
                  Pages("http://fav.example/") = Page("Fav", "")
@@ -67,6 +83,20 @@ Public Class BrowsingTests
                  Raise(main.ContextMenuStrip1, "OnOpening", New ComponentModel.CancelEventArgs())
                  main.ForwardToolStripMenuItem1.PerformClick()
                  WaitFor(Function() main.ComboBox1.Text = "http://two.example/")
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TitleTabAndBackFollowThePage()
+        OnUI(Sub()
+                 Dim main As frmMain = StartMain()
+                 Load(main, "http://one.example/", "One")
+                 Load(main, "http://two.example/", "Two")
+                 WaitFor(Function() main.Text = "Two - PritaZa", main.Text)
+                 Assert.Equal("Two", main.TabControl1.SelectedTab.Text)
+                 Assert.True(main.Button1.Enabled)
+                 Load(main, "http://long.example/", "A Title That Runs Past Thirty Characters")
+                 WaitFor(Function() main.TabControl1.SelectedTab.Text = "A Title That Runs Past Thirty ...", main.TabControl1.SelectedTab.Text)
              End Sub)
     End Sub
 

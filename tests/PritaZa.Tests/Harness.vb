@@ -117,9 +117,14 @@ Friend Module Harness
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        For Each setting As System.Configuration.SettingsProperty In Settings.Properties
-            Settings(setting.Name) = New System.Configuration.SettingsPropertyValue(setting).PropertyValue
-        Next
+        ' As a new install reads them: no saved file, nothing assigned.
+        Dim saved As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        If Directory.Exists(saved) Then
+            For Each folder As String In Directory.GetDirectories(saved, GetType(Harness).Assembly.GetName().Name & "_*", SearchOption.AllDirectories)
+                Directory.Delete(folder, True)
+            Next
+        End If
+        Settings.Reload()
     End Sub
 
     Public ReadOnly Property Settings As Global.PritaZa.My.MySettings

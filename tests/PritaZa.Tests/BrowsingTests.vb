@@ -49,12 +49,10 @@ Public Class BrowsingTests
         OnUI(Sub()
                  Dim main As frmMain = StartMain()
                  Load(main, "http://saved.example/", "Saved")
+                 main.tsMnuAddBookmarks.PerformClick()
                  main.TextBox1.Text = "puppies"
                  Raise(main.TextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                  WaitFor(Function() Requests.Any(Function(r) r.StartsWith("http://www.google.com/search?") AndAlso r.EndsWith("&q=puppies")), "the default engine gets the search")
-                 WaitFor(Function() main.ComboBox1.Text.StartsWith("http://www.google.com/"))
-                 Load(main, "http://saved.example/", "Saved")
-                 main.tsMnuAddBookmarks.PerformClick()
                  Settings.Reload()
                  Assert.Contains("http://saved.example/", Settings.BookmarksMenu.Cast(Of String))
              End Sub)

@@ -52,7 +52,7 @@ Public Class Calculator
 
         If entriesUBound < entryIndex + 1 Then 'checks if the array has room for the next two entries
             entriesUBound += 2
-            ReDim entries(entriesUBound)
+            ReDim Preserve entries(entriesUBound)
         End If
 
         ' Each operator press records two slots: the displayed text, then the operator.
@@ -229,11 +229,16 @@ Public Class Calculator
     End Sub
 
     ''' <summary>
-    ''' Works on the displayed value only and leaves prevOp untouched.
+    ''' Works on the displayed value only and leaves prevOp and the subtotal untouched.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        subTotal = Val(TextBox1.Text) ^ 0.5
-        TextBox1.Text = Str(subTotal)
+        If Val(TextBox1.Text) < 0 Then
+            TextBox1.Text = "Infinity : Invalid input"
+            newNoStarted = False
+            Exit Sub
+        End If
+        TextBox1.Text = Str(Val(TextBox1.Text) ^ 0.5)
+        newNoStarted = False
 
     End Sub
 
@@ -303,6 +308,7 @@ Public Class Calculator
             Exit Sub
         End If
         TextBox1.Text = Str(memoryNum)
+        newNoStarted = False
     End Sub
 
     Private Sub memclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memclear.Click
@@ -310,6 +316,7 @@ Public Class Calculator
             Exit Sub
         End If
         memoryNum = 0
+        MemStat.Text = ""
     End Sub
 #End Region
 

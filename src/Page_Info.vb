@@ -49,13 +49,13 @@ Public Class Page_Info
 
         asciiEncoding = Encoding.ASCII
         Dim sendBytes() As Byte = asciiEncoding.GetBytes(sRequestString)
+        Dim mysocket As Socket = Nothing
         Try
-            Dim mysocket As Socket
             Dim ipadd As IPAddress
             Dim hostInfo As IPHostEntry = Dns.GetHostEntry(sPathName)
             ipadd = hostInfo.AddressList(0)
             Dim remoteEP As IPEndPoint = New IPEndPoint(ipadd, cConnectTo)
-            mysocket = New Socket(AddressFamily.InterNetwork, _
+            mysocket = New Socket(ipadd.AddressFamily, _
                 SocketType.Stream, ProtocolType.Tcp)
             mysocket.Connect(remoteEP)
             If mysocket.Connected = False Then
@@ -73,6 +73,8 @@ Public Class Page_Info
                 mysocket = Nothing
             End If
         Catch ex As Exception
+        Finally
+            If mysocket IsNot Nothing Then mysocket.Close()
         End Try
 
         OpenURL = sHTML

@@ -47,13 +47,13 @@ Public Class Source
 
         asciiEncoding = Encoding.ASCII
         Dim sendBytes() As Byte = asciiEncoding.GetBytes(sRequestString)
+        Dim mysocket As Socket = Nothing
         Try
-            Dim mysocket As Socket
             Dim ipadd As IPAddress
             Dim hostInfo As IPHostEntry = Dns.GetHostEntry(sPathName)
             ipadd = hostInfo.AddressList(0)
             Dim remoteEP As IPEndPoint = New IPEndPoint(ipadd, cConnectTo)
-            mysocket = New Socket(AddressFamily.InterNetwork, _
+            mysocket = New Socket(ipadd.AddressFamily, _
                 SocketType.Stream, ProtocolType.Tcp)
             mysocket.Connect(remoteEP)
             If mysocket.Connected = False Then
@@ -75,24 +75,26 @@ Public Class Source
                 mysocket = Nothing
             End If
         Catch ex As Exception
+        Finally
+            If mysocket IsNot Nothing Then mysocket.Close()
         End Try
 
         OpenURL = sHTML
     End Function
     ''' <summary>
     ''' The source comes from the browser control, so opening the window makes no network request.
+    ''' A source that the opening window has already put in stays.
     ''' </summary>
     Private Sub Source_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        TextBox1.Text = frmMain.wb.DocumentText
+        If TextBox1.Text = "" Then TextBox1.Text = frmMain.wb.DocumentText
     End Sub
 
     Private Sub CopyAllTextToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyAllTextToolStripMenuItem.Click
-        ' Clipboard.SetText throws when given empty text.
-        Clipboard.SetText(TextBox1.Text)
+        ' Clipboard.SetText throws when given empty text, so an empty source empties the clipboard.
+        If TextBox1.Text = "" Then Clipboard.Clear() Else Clipboard.SetText(TextBox1.Text)
     End Sub
 
     Private Sub CopyTitleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyTitleToolStripMenuItem.Click
-        ' Replaces the shown source with the page title. The clipboard is not touched.
-        TextBox1.Text = frmMain.wb.DocumentTitle
+        If frmMain.wb.DocumentTitle = "" Then Clipboard.Clear() Else Clipboard.SetText(frmMain.wb.DocumentTitle)
     End Sub
 End Class

@@ -18,7 +18,8 @@ Public Class frmHistory
     End Sub
 
     ''' <summary>
-    ''' Always lists column 0, which matches RadioButton1 being checked by default in the designer.
+    ''' Always lists column 1, the address, which matches RadioButton1 (URL) being checked by
+    ''' default in the designer.
     ''' Keep the two in step if either changes.
     ''' </summary>
     Private Sub hisstory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -50,7 +51,7 @@ Public Class frmHistory
                         Dim shName As String = shf.GetDetailsOf(item, 0)
                         Dim shUrl As String = shf.GetDetailsOf(item, 1)
                         Dim shDate As String = shf.GetDetailsOf(item, 2)
-                        ListBox1.Items.Add(shName)
+                        ListBox1.Items.Add(shUrl)
 
                     Next
                 End If
@@ -87,7 +88,7 @@ Public Class frmHistory
                         Dim shUrl As String = shf.GetDetailsOf(item, 1)
                         Dim shDate As String = shf.GetDetailsOf(item, 2)
                         If RadioButton1.Checked Then
-                            ListBox1.Items.Add(shName)
+                            ListBox1.Items.Add(shUrl)
 
                         End If
                     Next
@@ -119,7 +120,7 @@ Public Class frmHistory
                         Dim shUrl As String = shf.GetDetailsOf(item, 1)
                         Dim shDate As String = shf.GetDetailsOf(item, 2)
                         If RadioButton2.Checked Then
-                            ListBox1.Items.Add(shUrl)
+                            ListBox1.Items.Add(shName)
 
                         End If
                     Next

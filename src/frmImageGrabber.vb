@@ -9,8 +9,9 @@ Public Class frmImageGrabber
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         ' This needs a page already loaded in frmMain's browser, because wDoc.Images is read at
-        ' once.
+        ' once; before that there is nothing to grab.
         Dim wDoc As HtmlDocument = frmMain.wb.Document
+        If wDoc Is Nothing Then Exit Sub
         pBar.Visible = True
         pBar.Maximum = wDoc.Images.Count
         For r = 0 To wDoc.Images.Count - 1
@@ -21,8 +22,9 @@ Public Class frmImageGrabber
                 ' Image0.jpg followed by Image2.jpg. The src name is only shown in the label.
                 img.Save(IO.Path.Combine(txtPath.Text, "Image" & r & ".jpg"), ImageFormat.Jpeg)
                 lblStatus.Text = "Saving " & name(UBound(name)).ToString & "..."
+                img.Dispose()
             End If
-            pBar.Value = r
+            pBar.Value = r + 1
             ' The downloads run on the UI thread, so this lets the bar and label repaint between
             ' images.
             Application.DoEvents()
@@ -52,9 +54,7 @@ Public Class frmImageGrabber
 
     Private Sub btnPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPath.Click
         Dim a As New FolderBrowserDialog
-        ' The dialog result is ignored, so cancelling writes the dialog's SelectedPath, empty for
-        ' a new dialog, into txtPath.
-        a.ShowDialog()
-        txtPath.Text = a.SelectedPath
+        ' Cancelling keeps the folder chosen before.
+        If a.ShowDialog() = DialogResult.OK Then txtPath.Text = a.SelectedPath
     End Sub
 End Class

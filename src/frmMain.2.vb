@@ -238,7 +238,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub ContextMenuStrip1_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
-        If wb.StatusText.Contains("http://") = False Then
+        If wb.StatusText.Contains("http://") = False And wb.StatusText.Contains("https://") = False Then
             OpenLinkInANewTabToolStripMenuItem.Visible = False
             CopyLinkToolStripMenuItem.Visible = False
             ToolStripSeparator2.Visible = False
@@ -521,7 +521,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub RemoveTab(ByVal sender As Object, ByVal e As EventArgs)
         'Close the tab button
-        TabControl1.TabPages.Remove(TabControl1.SelectedTab)
+        TabControl1.SelectedTab.Dispose()
     End Sub
     ''' <summary>
     ''' The source shown is DocumentText of the browser wb refers to, which may not be the selected

@@ -33,24 +33,24 @@ Partial Public Class frmMain
     ''' value navigates nowhere, but the box is still reset.
     ''' </summary>
     Private Sub SearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchToolStripMenuItem.Click
-        ' The typed text is appended to each provider's query string exactly as entered.
+        ' The typed text is escaped for each provider's query string, so &, #, + and % stay in it.
         If My.Settings.Search = "Google" Then ' Search with Google
-            wb.Navigate("http://www.google.com/search?sourceid=navclient&ie=UTF-8&rlz=1T4SUNA_enUS296US296&q=" & TextBox1.Text)
+            wb.Navigate("http://www.google.com/search?sourceid=navclient&ie=UTF-8&rlz=1T4SUNA_enUS296US296&q=" & Uri.EscapeDataString(TextBox1.Text))
         End If
         If My.Settings.Search = "You Tube" Then ' Search with YouTube
-            wb.Navigate("http://www.youtube.com/results?search_query=" & TextBox1.Text & "&search_type=&aq=-1&oq=")
+            wb.Navigate("http://www.youtube.com/results?search_query=" & Uri.EscapeDataString(TextBox1.Text) & "&search_type=&aq=-1&oq=")
         End If
         If My.Settings.Search = "Yahoo!" Then ' Search with Yahoo!
-            wb.Navigate("http://search.yahoo.com/search?p=" & TextBox1.Text & "&fr=yfp-t-501&toggle=1&cop=mss&ei=UTF-8&fp_ip=IN&vc=")
+            wb.Navigate("http://search.yahoo.com/search?p=" & Uri.EscapeDataString(TextBox1.Text) & "&fr=yfp-t-501&toggle=1&cop=mss&ei=UTF-8&fp_ip=IN&vc=")
         End If
         If My.Settings.Search = "Wikipedia" Then ' Search with Wikipedia
-            wb.Navigate("http://en.wikipedia.org/w/index.php?title=Special%3ASearch&search=" & TextBox1.Text)
+            wb.Navigate("http://en.wikipedia.org/w/index.php?title=Special%3ASearch&search=" & Uri.EscapeDataString(TextBox1.Text))
         End If
         If My.Settings.Search = "Bing" Then ' Search with Bing
-            wb.Navigate("http://www.bing.com/search?q=" & TextBox1.Text & "&go=&form=QBLH&filt=all&qs=n&sk=")
+            wb.Navigate("http://www.bing.com/search?q=" & Uri.EscapeDataString(TextBox1.Text) & "&go=&form=QBLH&filt=all&qs=n&sk=")
         End If
         If My.Settings.Search = "Ask" Then ' Search with Ask
-            wb.Navigate("http://www.ask.com/web?q=" & TextBox1.Text & "&search=&qsrc=0&o=0&l=dir")
+            wb.Navigate("http://www.ask.com/web?q=" & Uri.EscapeDataString(TextBox1.Text) & "&search=&qsrc=0&o=0&l=dir")
         End If
         ' Putting the placeholder back relies on TextBox1_Click to clear it again before the next
         ' search.
@@ -58,10 +58,10 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This fires on every click, so clicking into a half-typed query also wipes it.
+    ''' Clears the placeholder; a click into a half-typed query keeps it.
     ''' </summary>
     Private Sub TextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.Click
-        TextBox1.Text = ""
+        If TextBox1.Text = "Search Bar" Then TextBox1.Text = ""
     End Sub
 
     ''' <summary>

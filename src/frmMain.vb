@@ -83,21 +83,25 @@ Partial Public Class frmMain
 
         ' Only value 1 checks for updates at start-up. Value 2 does nothing here.
         If My.Settings.Update = 1 Then
+            ' A check that cannot reach the server is skipped, so the browser still starts.
+            Try
+                Dim WebRequestObject As HttpWebRequest = HttpWebRequest.Create("http://downloads.example/u/browserversion.txt")
+                Dim WebResponseObject As HttpWebResponse = WebRequestObject.GetResponse
+                Dim WebSource As StreamReader = New StreamReader(WebResponseObject.GetResponseStream)
+                Dim gotohome As String = WebSource.ReadToEnd
+                WebSource.Close()
+                Dim local As String = Application.ProductVersion
 
-            Dim WebRequestObject As HttpWebRequest = HttpWebRequest.Create("http://downloads.example/u/browserversion.txt")
-            Dim WebResponseObject As HttpWebResponse = WebRequestObject.GetResponse
-            Dim WebSource As StreamReader = New StreamReader(WebResponseObject.GetResponseStream)
-            Dim gotohome As String = WebSource.ReadToEnd
-            Dim local As String = Application.ProductVersion
+                ' The version check is a substring test, so the remote text may list several current
+                ' versions.
+                If gotohome.Contains(local) Then
+                    MsgBox("You are up todate :D")
+                Else
+                    wbupdate.ShowDialog()
 
-            ' The version check is a substring test, so the remote text may list several current
-            ' versions. It runs before the Try below, so errors here are not swallowed by it.
-            If gotohome.Contains(local) Then
-                MsgBox("You are up todate :D")
-            Else
-                wbupdate.ShowDialog()
-
-            End If
+                End If
+            Catch ex As WebException
+            End Try
 
         End If
 
@@ -276,6 +280,9 @@ Partial Public Class frmMain
         sFormat.LineAlignment = StringAlignment.Center
 
         e.Graphics.DrawString(TabControl1.TabPages(e.Index).Text, MainFont, OBrush, tabiconrect, sFormat)
+        OBrush.Dispose()
+        MainFont.Dispose()
+        sFormat.Dispose()
 
     End Sub
 
@@ -286,7 +293,7 @@ Partial Public Class frmMain
             ' edge, 6 px down). If either offset changes, change both.
             Dim closeButton As New Rectangle(r.Right - 18, r.Top + 6, 9, 9)
             If closeButton.Contains(e.Location) Then
-                Me.TabControl1.TabPages.RemoveAt(i)
+                Me.TabControl1.TabPages(i).Dispose()
                 Exit For
             End If
         Next
@@ -315,6 +322,8 @@ Partial Public Class frmMain
         ' WithEvents rebinds here, so the wb_ handlers follow only the browser in the selected
         ' tab. A background tab's title, history and block checks are not handled until that tab
         ' is selected again. Each tab page must keep its browser as Controls(0).
+        ' SelectedTab is Nothing once the last tab has been removed.
+        If TabControl1.SelectedTab Is Nothing Then Exit Sub
         wb = TabControl1.SelectedTab.Controls(0)
 
         Try

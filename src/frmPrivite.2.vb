@@ -55,19 +55,23 @@ Partial Public Class frmPrivite
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If My.Settings.Update = 1 Then
-            ' This request runs before the Try block below.
-            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://updates.example/browserversion.txt"), HttpWebRequest)
-            Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
-            Dim reader As New StreamReader(response.GetResponseStream())
-            Dim string1 As String = reader.ReadToEnd()
-            Dim string2 As String = Application.ProductVersion
+            ' A check that cannot reach the server is skipped, so the window still opens.
+            Try
+                Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://updates.example/browserversion.txt"), HttpWebRequest)
+                Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
+                Dim reader As New StreamReader(response.GetResponseStream())
+                Dim string1 As String = reader.ReadToEnd()
+                reader.Close()
+                Dim string2 As String = Application.ProductVersion
 
 
-            If string1.Contains(string2) Then
-                MsgBox("You are up todate :D")
-            Else
-                wbupdate.ShowDialog()
-            End If
+                If string1.Contains(string2) Then
+                    MsgBox("You are up todate :D")
+                Else
+                    wbupdate.ShowDialog()
+                End If
+            Catch ex As WebException
+            End Try
         End If
 
         If My.Settings.Update = 2 Then
@@ -242,6 +246,9 @@ Partial Public Class frmPrivite
         stringF.Alignment = StringAlignment.Center
         stringF.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(TabControl1.TabPages.Item(e.Index).Text, TabFont, CType(TabTextBrush, Brush), CType(TextRect, RectangleF), stringF)
+        TabTextBrush.Dispose()
+        TabFont.Dispose()
+        stringF.Dispose()
 
 
 
@@ -260,9 +267,9 @@ Partial Public Class frmPrivite
 
             ' Check if the mouse pointer lies in the bounds of the XButton
             If XButton.Contains(e.Location) Then
-                ' Remove the tab
-                TabControl1.TabPages.RemoveAt(index)
-                ' Stop after the first hit, because RemoveAt shifts the indexes of the remaining
+                ' Remove the tab, and free it and its browser
+                TabControl1.TabPages(index).Dispose()
+                ' Stop after the first hit, because removing a tab shifts the indexes of the remaining
                 ' tabs.
                 Exit Sub
             End If

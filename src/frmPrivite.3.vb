@@ -171,7 +171,7 @@ Partial Public Class frmPrivite
         End Try
     End Sub
     Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
-        If wb.StatusText.Contains("http://") Then
+        If wb.StatusText.Contains("http://") Or wb.StatusText.Contains("https://") Then
             Me.OpenLinkInANewTabToolStripMenuItem.Visible = True
             Me.CopyLinkToolStripMenuItem.Visible = True
             Me.ToolStripSeparator2.Visible = True
@@ -392,7 +392,7 @@ Partial Public Class frmPrivite
 
     End Sub
     Private Sub RemoveTab(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.TabControl1.TabPages.Remove(Me.TabControl1.SelectedTab)
+        Me.TabControl1.SelectedTab.Dispose()
     End Sub
     Private Sub ViewSource(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SourceToolStripMenuItem.Click
         Dim frm As New Source

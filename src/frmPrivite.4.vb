@@ -47,30 +47,30 @@ Partial Public Class frmPrivite
         ' Each engine is an exact match on the saved name; any other value navigates nowhere, yet
         ' the box is still reset below.
         If My.Settings.Search = "Google" Then
-            wb.Navigate("http://www.google.com/search?sourceid=navclient&ie=UTF-8&rlz=1T4SUNA_enUS296US296&q=" + TextBox1.Text)
+            wb.Navigate("http://www.google.com/search?sourceid=navclient&ie=UTF-8&rlz=1T4SUNA_enUS296US296&q=" + Uri.EscapeDataString(TextBox1.Text))
         End If
         If My.Settings.Search = "You Tube" Then
-            wb.Navigate("http://www.youtube.com/results?search_query=" + TextBox1.Text + "&search_type=&aq=-1&oq=")
+            wb.Navigate("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(TextBox1.Text) + "&search_type=&aq=-1&oq=")
         End If
         If My.Settings.Search = "Yahoo!" Then
-            wb.Navigate("http://search.yahoo.com/search?p=" + TextBox1.Text + "&fr=yfp-t-501&toggle=1&cop=mss&ei=UTF-8&fp_ip=IN&vc=")
+            wb.Navigate("http://search.yahoo.com/search?p=" + Uri.EscapeDataString(TextBox1.Text) + "&fr=yfp-t-501&toggle=1&cop=mss&ei=UTF-8&fp_ip=IN&vc=")
         End If
         If My.Settings.Search = "Wikipedia" Then
-            wb.Navigate("http://en.wikipedia.org/w/index.php?title=Special%3ASearch&search=" + TextBox1.Text)
+            wb.Navigate("http://en.wikipedia.org/w/index.php?title=Special%3ASearch&search=" + Uri.EscapeDataString(TextBox1.Text))
         End If
         If My.Settings.Search = "Bing" Then
-            wb.Navigate("http://www.bing.com/search?q=" + TextBox1.Text + "&go=&form=QBLH&filt=all&qs=n&sk=")
+            wb.Navigate("http://www.bing.com/search?q=" + Uri.EscapeDataString(TextBox1.Text) + "&go=&form=QBLH&filt=all&qs=n&sk=")
         End If
         If My.Settings.Search = "Ask" Then
-            wb.Navigate("http://www.ask.com/web?q=" + TextBox1.Text + "&search=&qsrc=0&o=0&l=dir")
+            wb.Navigate("http://www.ask.com/web?q=" + Uri.EscapeDataString(TextBox1.Text) + "&search=&qsrc=0&o=0&l=dir")
         End If
         ' Puts back the prompt text, which the click handler clears before the user types.
         TextBox1.Text = "Search Bar"
     End Sub
 
     Private Sub TextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.Click
-        ' Clears everything on each click, including text already typed, not only the prompt.
-        TextBox1.Text = ""
+        ' Clears the prompt; text already typed stays.
+        If TextBox1.Text = "Search Bar" Then TextBox1.Text = ""
     End Sub
 
     Private Sub CutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem1.Click

@@ -122,7 +122,7 @@ Partial Public Class frmPrivite
     ''' need the Unicode modifier.
     ''' </summary>
     Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, _
-    ByVal lpstrReturnString As String, ByVal uReturnLength As Long, ByVal hwndCallback As Long) As Long
+    ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As IntPtr) As Integer
     Const TAB_MARGIN As Integer = 3
     Dim m_Xwid As Integer = 8
 End Class

@@ -23,8 +23,15 @@ Public Class BrowserWindowTests
                  Dim r As Rectangle = main.TabControl1.GetTabRect(1)
                  Raise(main.TabControl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.Left + 20, r.Top + 9, 0))
                  Assert.Equal(3, main.TabControl1.TabPages.Count)
+                 Dim closed As Control = main.TabControl1.TabPages(1).Controls(0)
                  Raise(main.TabControl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.Right - 14, r.Top + 9, 0))
                  Assert.Equal(2, main.TabControl1.TabPages.Count)
+                 Assert.True(closed.IsDisposed, "the closed tab's browser is let go")
+                 ' Closing the last tab leaves an empty window.
+                 Raise(main.TabControl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.Right - 14, r.Top + 9, 0))
+                 r = main.TabControl1.GetTabRect(0)
+                 Raise(main.TabControl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.Right - 14, r.Top + 9, 0))
+                 Assert.Equal(0, main.TabControl1.TabPages.Count)
              End Sub)
     End Sub
 
@@ -44,6 +51,22 @@ Public Class BrowserWindowTests
                  main.ToolStripButton6.PerformClick()
                  Assert.Equal(FormBorderStyle.Sizable, main.FormBorderStyle)
                  Assert.Equal("Full Screen", main.FullScreenToolStripMenuItem.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThePagesMenuOffersHttpAndHttpsLinksButNotOtherStatus()
+        OnUI(Sub()
+                 Dim main As frmMain = StartMain()
+                 Dim privateWindow As frmPrivite = DialogTests.OpenPrivate(main)
+                 For Each status As String In {"https://secure.example/", "http://plain.example/", "Done"}
+                     Hover(main.wb, status)
+                     Raise(main.ContextMenuStrip1, "OnOpening", New ComponentModel.CancelEventArgs())
+                     Assert.Equal(status <> "Done", main.OpenLinkInANewTabToolStripMenuItem.Available)
+                     Hover(privateWindow.wb, status)
+                     Raise(privateWindow.ContextMenuStrip1, "OnOpening", New ComponentModel.CancelEventArgs())
+                     Assert.Equal(status <> "Done", privateWindow.CopyLinkToolStripMenuItem.Available)
+                 Next
              End Sub)
     End Sub
 

@@ -41,6 +41,14 @@ Public Class BrowsingTests
                  Raise(main.TextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                  WaitFor(Function() Requests.Any(Function(r) r.StartsWith("http://en.wikipedia.org/w/index.php?title=Special") AndAlso r.EndsWith("&search=kittens")))
                  Assert.Equal("Search Bar", main.TextBox1.Text)
+                 ' The words reach the engine whole, in both windows.
+                 main.TextBox1.Text = "cats & dogs #1+50%"
+                 main.SearchToolStripMenuItem.PerformClick()
+                 WaitFor(Function() Requests.Any(Function(r) r.EndsWith("&search=cats%20%26%20dogs%20%231%2B50%25")), "the main window's search")
+                 Dim privateWindow As frmPrivite = DialogTests.OpenPrivate(main)
+                 privateWindow.TextBox1.Text = "fish & chips"
+                 privateWindow.SearchToolStripMenuItem.PerformClick()
+                 WaitFor(Function() Requests.Any(Function(r) r.EndsWith("&search=fish%20%26%20chips")), "the private window's search")
              End Sub)
     End Sub
 
@@ -123,6 +131,17 @@ Public Class BrowsingTests
                                           End Sub)
                  Go(main.ComboBox1, "http://files.example/setup.exe")
                  WaitFor(Function() shown = "http://files.example/setup.exe", "the download manager opens")
+                 ' A link that would open a new window, in either browser window.
+                 For Each browser As exBrowser In {main.wb, DialogTests.OpenPrivate(main).wb}
+                     shown = Nothing
+                     WhenShown("frmDownload", Sub(box)
+                                                  shown = CType(box, frmDownload).txtURL.Text
+                                                  box.Close()
+                                              End Sub)
+                     Hover(browser, "http://files.example/tool.zip")
+                     Raise(browser, "OnNewWindow", New ComponentModel.CancelEventArgs())
+                     Assert.Equal("http://files.example/tool.zip", shown)
+                 Next
                  Settings.UseDLManager = False
                  Go(main.ComboBox1, "http://files.example/setup.exe")
                  WaitFor(Function() main.wb.DocumentText = "MZ", "without the manager the address loads")
@@ -138,7 +157,20 @@ Public Class BrowsingTests
                  Dim viewer As Source = Opened(Of Source)()
                  Assert.Contains("<p>Source Test text</p>", viewer.TextBox1.Text)
                  viewer.CopyTitleToolStripMenuItem.PerformClick()
-                 Assert.Equal("Source Test", viewer.TextBox1.Text)
+                 Assert.Equal("Source Test", Clipboard.GetText())
+                 Assert.Contains("<p>Source Test text</p>", viewer.TextBox1.Text)
+                 viewer.CopyAllTextToolStripMenuItem.PerformClick()
+                 Assert.Equal(viewer.TextBox1.Text, Clipboard.GetText())
+                 ' A blank page has no text to copy.
+                 viewer.Close()
+                 Pages("http://blank.example/") = ""
+                 Go(main.ComboBox1, "http://blank.example/")
+                 WaitFor(Function() main.wb.DocumentText = "", "the blank page loads")
+                 main.SourceToolStripMenuItem.PerformClick()
+                 viewer = Opened(Of Source)()
+                 Assert.Equal("", viewer.TextBox1.Text)
+                 viewer.CopyAllTextToolStripMenuItem.PerformClick()
+                 Assert.Equal("", Clipboard.GetText())
              End Sub)
     End Sub
 
@@ -150,6 +182,11 @@ Public Class BrowsingTests
                      Pages("http://pics.example/a.png") = Text.Encoding.GetEncoding(28591).GetString(png.ToArray())
                  End Using
                  Dim main As frmMain = StartMain()
+                 ' Before a new tab's page has loaded there is nothing to grab.
+                 main.NewTabToolStripMenuItem.PerformClick()
+                 main.ToolStripButton7.PerformClick()
+                 Opened(Of frmImageGrabber)().btnStart.PerformClick()
+                 Opened(Of frmImageGrabber)().Close()
                  Pages("http://pics.example/") = Page("Pics", "<img src=""http://pics.example/a.png""><img src=""http://pics.example/a.png"">")
                  Go(main.ComboBox1, "http://pics.example/")
                  WaitFor(Function() main.wb.DocumentTitle = "Pics")
@@ -185,6 +222,11 @@ Public Class BrowsingTests
                                        End Sub)
                  StartMain(Sub() Settings.Update = 1)
                  Assert.True(updateShown)
+                 ' With the server out of reach both windows still open their first tab.
+                 Pages.TryRemove(versions, Nothing)
+                 Dim offline As frmMain = StartMain(Sub() Settings.Update = 1)
+                 Assert.Equal(1, offline.TabControl1.TabPages.Count)
+                 Assert.Equal(1, DialogTests.OpenPrivate(offline).TabControl1.TabPages.Count)
              End Sub)
     End Sub
 
@@ -199,12 +241,14 @@ Public Class BrowsingTests
     End Sub
 
     <Fact>
-    Public Sub ThePrivateWindowRecordsNoHistory()
+    Public Sub ThePrivateWindowRecordsNoHistoryAndShowsItsOwnSource()
         OnUI(Sub()
                  Pages("http://secret.example/") = Page("Secret", "")
                  Dim privateWindow As frmPrivite = DialogTests.OpenPrivate(StartMain())
                  Go(privateWindow.ComboBox1, "http://secret.example/")
                  WaitFor(Function() privateWindow.wb.DocumentTitle = "Secret")
+                 privateWindow.SourceToolStripMenuItem.PerformClick()
+                 Assert.Contains("<title>Secret</title>", Opened(Of Source)().TextBox1.Text)
                  Assert.DoesNotContain("http://secret.example/", Settings.History.Cast(Of String))
                  Assert.DoesNotContain("http://secret.example/", Settings.history_Menu2.Cast(Of String))
              End Sub)

@@ -49,6 +49,21 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Public Sub SquareRootOfTheDisplayKeepsThePendingSumAndRefusesANegative()
+        OnUI(Sub()
+                 Dim c As Calculator = OpenCalculator()
+                 Keys(c.btn9, c.btnPlus, c.btn1, c.btn6, c.Button6)
+                 Assert.Equal(4, Val(c.TextBox1.Text))
+                 Keys(c.Button7)
+                 Assert.Equal(13, Val(c.TextBox1.Text))
+                 Keys(c.btn9, c.Button6, c.btn5)
+                 Assert.Equal("5", c.TextBox1.Text)
+                 Keys(c.plumin, c.Button6)
+                 Assert.StartsWith("Infinity", c.TextBox1.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MemoryKeys()
         OnUI(Sub()
                  Dim c As Calculator = OpenCalculator()
@@ -56,8 +71,10 @@ Public Class CalculatorTests
                  Assert.Equal("M+", c.MemStat.Text)
                  Keys(c.btnCE, c.btn8, c.MemMinus)
                  Assert.Equal("M-", c.MemStat.Text)
-                 Keys(c.btnC, c.memre)
+                 Keys(c.btnC, c.btn2, c.memre)
                  Assert.Equal(-3, Val(c.TextBox1.Text))
+                 Keys(c.btn7)
+                 Assert.Equal("7", c.TextBox1.Text)
                  Keys(c.memclear, c.memre)
                  Assert.Equal(0, Val(c.TextBox1.Text))
              End Sub)

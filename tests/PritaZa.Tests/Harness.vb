@@ -18,6 +18,7 @@ Friend Module Harness
     Public ReadOnly Requests As New ConcurrentQueue(Of String)
     Public Const StartPage As String = "http://www.homepage.example/startpage"
     Private ui As Control
+    Private uncaught As Exception
 
     Sub New()
         Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
@@ -38,6 +39,9 @@ Friend Module Harness
                                      invoker = New Control()
                                      invoker.CreateControl()
                                      ready.Set()
+                                     ' An error that a window's own code lets through fails the test instead of
+                                     ' waiting in Mono's error dialog.
+                                     AddHandler Application.ThreadException, Sub(sender, e) uncaught = e.Exception
                                      Application.Run()
                                  End Sub) With {.IsBackground = True}
         window.SetApartmentState(ApartmentState.STA)
@@ -87,6 +91,7 @@ Friend Module Harness
                           failure = ex
                       End Try
                   End Sub)
+        If failure Is Nothing Then failure = Interlocked.Exchange(uncaught, Nothing)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -172,6 +177,12 @@ Friend Module Harness
     Public Function Opened(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
     End Function
+
+    ''' <summary>Puts a link in a browser's status text, as the engine does while the pointer is
+    ''' over the link.</summary>
+    Public Sub Hover(ByVal browser As WebBrowser, ByVal link As String)
+        GetType(WebBrowserBase).GetField("status", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(browser, link)
+    End Sub
 
     ''' <summary>Raises a control's own event as a user's click or key would.</summary>
     Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)

@@ -269,8 +269,8 @@ Partial Public Class frmPrivite
             If XButton.Contains(e.Location) Then
                 ' Remove the tab, and free it and its browser
                 TabControl1.TabPages(index).Dispose()
-                ' Stop after the first hit, because removing a tab shifts the indexes of the remaining
-                ' tabs.
+                ' Stop after the first hit, because removing a tab shifts the indexes of the
+                ' remaining tabs.
                 Exit Sub
             End If
         Next

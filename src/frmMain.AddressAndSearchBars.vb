@@ -1,12 +1,8 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' ComboBox1 is declared as a TextBox, so the Cut, Copy and Paste handlers below call TextBox
-    ''' methods on it.
-    ''' </summary>
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents ComboBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents AddressBar As System.Windows.Forms.TextBox
 
     Private Enum Exec
         OLECMDID_OPTICAL_ZOOM = 63    ' (0x3F)
@@ -66,18 +62,18 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The numbered menu items split by target. CutToolStripMenuItem1, CopyToolStripMenuItem2 and
-    ''' PasteToolStripMenuItem2 act on ComboBox1, and the next three act on TextBox1.
+    ''' PasteToolStripMenuItem2 act on AddressBar, and the next three act on TextBox1.
     ''' </summary>
     Private Sub CutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem1.Click
-        ComboBox1.Cut()
+        AddressBar.Cut()
     End Sub
 
     Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
-        ComboBox1.Copy()
+        AddressBar.Copy()
     End Sub
 
     Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
-        ComboBox1.Paste()
+        AddressBar.Paste()
     End Sub
 
     Private Sub CutToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem2.Click

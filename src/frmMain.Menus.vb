@@ -99,24 +99,24 @@ Partial Public Class frmMain
     ''' The mode is set again on every click, so a change to the suggest setting takes effect the
     ''' next time the box is clicked.
     ''' </summary>
-    Private Sub ComboBox1_Click1(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox1.Click
+    Private Sub AddressBar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddressBar.Click
         'Suggestion for ComboBox.AutoSuggest mode
         If My.Settings.suggest = True Then
-            ComboBox1.AutoCompleteMode = AutoCompleteMode.Suggest
-            ComboBox1.AutoCompleteSource = AutoCompleteSource.HistoryList     'Auto Suggesting
+            AddressBar.AutoCompleteMode = AutoCompleteMode.Suggest
+            AddressBar.AutoCompleteSource = AutoCompleteSource.HistoryList     'Auto Suggesting
         Else
-            ComboBox1.AutoCompleteMode = AutoCompleteMode.None
-            ComboBox1.AutoCompleteSource = AutoCompleteSource.None
+            AddressBar.AutoCompleteMode = AutoCompleteMode.None
+            AddressBar.AutoCompleteSource = AutoCompleteSource.None
         End If
     End Sub
-    Private Sub AddressBar_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ComboBox1.KeyDown 'As Address bar is pressed
+    Private Sub AddressBar_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles AddressBar.KeyDown 'As Address bar is pressed
         'If user presses 'Enter' while on the textbox, then navigate to the URL typed inside
         Try
             ' KeyData includes modifier keys, so only a plain Enter navigates and Shift+Enter or
             ' Ctrl+Enter do not. Suppressing the key press keeps the Enter from also reaching the
             ' box.
             If e.KeyData = (Keys.Enter) Then
-                wb.Navigate(ComboBox1.Text)
+                wb.Navigate(AddressBar.Text)
                 e.SuppressKeyPress = True
             End If
 
@@ -186,9 +186,9 @@ Partial Public Class frmMain
     Private Sub BookmarkThisPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMnuAddBookmarks.Click, ToolStripMenuItem8.Click
         'We'll grab the saved string with My.Settings.BookmarksMenu and add the address bar text.
 
-        My.Settings.BookmarksMenu.Add(ComboBox1.Text)
+        My.Settings.BookmarksMenu.Add(AddressBar.Text)
         'First off updates the list while the app is open
-        BookmarksToolStripMenuItem.DropDownItems.Add(ComboBox1.Text)
+        BookmarksToolStripMenuItem.DropDownItems.Add(AddressBar.Text)
         'Then save the settings
         My.Settings.Save()
         'Finally, show notification and show that they do have bookmarks
@@ -297,12 +297,12 @@ Partial Public Class frmMain
             ' so it lays itself out over the full screen.
             Me.WindowState = FormWindowState.Normal
             Me.WindowState = FormWindowState.Maximized
-            ToolStripButton6.Visible = True
+            ExitFullScreenToolStripMenuItem.Visible = True
             FullScreenToolStripMenuItem.Text = "Exit Full Screen"
         ElseIf FullScreenToolStripMenuItem.Text = "Exit Full Screen" Then
             ' Leaving full screen restores the border but leaves the window maximized.
             Me.FormBorderStyle = FormBorderStyle.Sizable
-            ToolStripButton6.Visible = False
+            ExitFullScreenToolStripMenuItem.Visible = False
             FullScreenToolStripMenuItem.Text = "Full Screen"
         End If
     End Sub
@@ -348,21 +348,21 @@ Partial Public Class frmMain
         'Displays the document explorer dev by Microsoft (HTML Explorer IE Dev)
         wb.ShowDocumentExplorer()
     End Sub
-    Private Sub TextBox1_TextChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged
+    Private Sub AddressBar_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddressBar.TextChanged
         Try
             ' "https" anywhere in the text turns the box green, not only at the start of the
             ' address.
-            If ComboBox1.Text.Contains("https") Then
-                ComboBox1.BackColor = System.Drawing.Color.LightGreen
+            If AddressBar.Text.Contains("https") Then
+                AddressBar.BackColor = System.Drawing.Color.LightGreen
             Else
-                ComboBox1.BackColor = System.Drawing.Color.White
+                AddressBar.BackColor = System.Drawing.Color.White
             End If
         Catch ex As Exception
 
         End Try
     End Sub
 
-    Private Sub GrabAllImages(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+    Private Sub GrabAllImages(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrabAllImagesToolStripMenuItem.Click
         Dim frmimg As New PritaZa.frmImageGrabber
         frmimg.Show()
     End Sub
@@ -391,12 +391,12 @@ Partial Public Class frmMain
         'Loads form to view the cookies
         frmCookies.Show()
     End Sub
-    Private Sub ExitFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+    Private Sub ExitFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitFullScreenToolStripMenuItem.Click
         'Exit the full screen mode
         Me.FormBorderStyle = FormBorderStyle.Sizable
         Panel1.Visible = True
         FullScreenToolStripMenuItem.Text = "Full Screen"
-        ToolStripButton6.Visible = False
+        ExitFullScreenToolStripMenuItem.Visible = False
     End Sub
     Private Sub oDoc_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.HtmlElementEventArgs) Handles oDoc.MouseDown
     End Sub
@@ -495,7 +495,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub CopyURL(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'Copy the address bar text to the clipboard
-        Clipboard.SetText(ComboBox1.Text)
+        Clipboard.SetText(AddressBar.Text)
     End Sub
     Private Sub WwwnsurfwebbrowserbizToolStripMenuItem_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
@@ -701,11 +701,11 @@ Partial Public Class frmMain
 
         End Try
     End Sub
-    Private Sub BackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub BackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackToolStripMenuItem.Click
         'Browses to the last page in history
         wb.GoBack()
     End Sub
-    Private Sub ForwardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub ForwardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForwardToolStripMenuItem.Click
         'Opens next page in history. When the user clicks 'forward'
         wb.GoForward()
     End Sub

@@ -27,7 +27,7 @@ Partial Class frmMain
         Me.MenuStrip2 = New System.Windows.Forms.MenuStrip()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.ComboBox1 = New System.Windows.Forms.TextBox()
+        Me.AddressBar = New System.Windows.Forms.TextBox()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
@@ -73,7 +73,7 @@ Partial Class frmMain
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExtrasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CalculatorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripButton7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GrabAllImagesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EjectMyCDDriveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
@@ -82,12 +82,12 @@ Partial Class frmMain
         Me.FunToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FlyingThingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FlyingThingsOffToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Button1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Button2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ForwardToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RefreshToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HomeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddTabToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripButton6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExitFullScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SearchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripDropDownButton2 = New System.Windows.Forms.ToolStripDropDownButton()
         Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripMenuItem()
@@ -149,7 +149,7 @@ Partial Class frmMain
         '
         'MenuStrip2
         '
-        Me.MenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Button1, Me.Button2, Me.RefreshToolStripMenuItem, Me.HomeToolStripMenuItem, Me.AddTabToolStripMenuItem, Me.ToolStripButton6, Me.SearchToolStripMenuItem})
+        Me.MenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BackToolStripMenuItem, Me.ForwardToolStripMenuItem, Me.RefreshToolStripMenuItem, Me.HomeToolStripMenuItem, Me.AddTabToolStripMenuItem, Me.ExitFullScreenToolStripMenuItem, Me.SearchToolStripMenuItem})
         Me.MenuStrip2.Location = New System.Drawing.Point(0, 24)
         Me.MenuStrip2.Size = New System.Drawing.Size(784, 24)
         Me.MenuStrip2.Name = "MenuStrip2"
@@ -352,7 +352,7 @@ Partial Class frmMain
         '
         'ExtrasToolStripMenuItem
         '
-        Me.ExtrasToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CalculatorToolStripMenuItem, Me.ToolStripButton7, Me.EjectMyCDDriveToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.ToolStripSeparator4, Me.LanviraToolStripMenuItem, Me.AboutPritaZaToolStripMenuItem})
+        Me.ExtrasToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CalculatorToolStripMenuItem, Me.GrabAllImagesToolStripMenuItem, Me.EjectMyCDDriveToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.ToolStripSeparator4, Me.LanviraToolStripMenuItem, Me.AboutPritaZaToolStripMenuItem})
         Me.ExtrasToolStripMenuItem.Name = "ExtrasToolStripMenuItem"
         Me.ExtrasToolStripMenuItem.Text = "E&xtras"
         '
@@ -361,10 +361,10 @@ Partial Class frmMain
         Me.CalculatorToolStripMenuItem.Name = "CalculatorToolStripMenuItem"
         Me.CalculatorToolStripMenuItem.Text = "Calculator"
         '
-        'ToolStripButton7
+        'GrabAllImagesToolStripMenuItem
         '
-        Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "Grab All Images"
+        Me.GrabAllImagesToolStripMenuItem.Name = "GrabAllImagesToolStripMenuItem"
+        Me.GrabAllImagesToolStripMenuItem.Text = "Grab All Images"
         '
         'EjectMyCDDriveToolStripMenuItem
         '
@@ -406,15 +406,15 @@ Partial Class frmMain
         Me.FlyingThingsOffToolStripMenuItem.Name = "FlyingThingsOffToolStripMenuItem"
         Me.FlyingThingsOffToolStripMenuItem.Text = "Flying Things Off"
         '
-        'Button1
+        'BackToolStripMenuItem
         '
-        Me.Button1.Name = "Button1"
-        Me.Button1.Text = "Back"
+        Me.BackToolStripMenuItem.Name = "BackToolStripMenuItem"
+        Me.BackToolStripMenuItem.Text = "Back"
         '
-        'Button2
+        'ForwardToolStripMenuItem
         '
-        Me.Button2.Name = "Button2"
-        Me.Button2.Text = "Forward"
+        Me.ForwardToolStripMenuItem.Name = "ForwardToolStripMenuItem"
+        Me.ForwardToolStripMenuItem.Text = "Forward"
         '
         'RefreshToolStripMenuItem
         '
@@ -431,11 +431,11 @@ Partial Class frmMain
         Me.AddTabToolStripMenuItem.Name = "AddTabToolStripMenuItem"
         Me.AddTabToolStripMenuItem.Text = "Add Tab"
         '
-        'ToolStripButton6
+        'ExitFullScreenToolStripMenuItem
         '
-        Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "Exit Full Screen"
-        Me.ToolStripButton6.Visible = False
+        Me.ExitFullScreenToolStripMenuItem.Name = "ExitFullScreenToolStripMenuItem"
+        Me.ExitFullScreenToolStripMenuItem.Text = "Exit Full Screen"
+        Me.ExitFullScreenToolStripMenuItem.Visible = False
         '
         'SearchToolStripMenuItem
         '
@@ -603,7 +603,7 @@ Partial Class frmMain
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.TextBox1)
-        Me.Panel1.Controls.Add(Me.ComboBox1)
+        Me.Panel1.Controls.Add(Me.AddressBar)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 48)
@@ -620,14 +620,14 @@ Partial Class frmMain
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Address"
         '
-        'ComboBox1
+        'AddressBar
         '
-        Me.ComboBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ComboBox1.ContextMenuStrip = Me.urlbarright
-        Me.ComboBox1.Location = New System.Drawing.Point(54, 3)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(544, 20)
-        Me.ComboBox1.TabIndex = 1
+        Me.AddressBar.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.AddressBar.ContextMenuStrip = Me.urlbarright
+        Me.AddressBar.Location = New System.Drawing.Point(54, 3)
+        Me.AddressBar.Name = "AddressBar"
+        Me.AddressBar.Size = New System.Drawing.Size(544, 20)
+        Me.AddressBar.TabIndex = 1
         '
         'TextBox1
         '
@@ -758,7 +758,7 @@ Partial Class frmMain
     Friend WithEvents tmrTimeIP As System.Windows.Forms.Timer
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitFullScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Cookies As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TMRADJUST As System.Windows.Forms.Timer
     Friend WithEvents popup As System.Windows.Forms.Panel
@@ -783,8 +783,8 @@ Partial Class frmMain
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
-    Friend WithEvents Button1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Button2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForwardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -826,7 +826,7 @@ Partial Class frmMain
     Friend WithEvents ExtrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CalculatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EjectMyCDDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrabAllImagesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OpenLinkInANewTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -35,7 +35,7 @@ Partial Public Class frmMain
     Private Sub Changetext()
         ChangeIcon()
 
-        ComboBox1.Text = wb.Url.ToString()
+        AddressBar.Text = wb.Url.ToString()
         Me.Text = wb.DocumentTitle + " - PritaZa"
         TabControl1.SelectedTab.Text = wb.DocumentTitle
     End Sub
@@ -111,7 +111,7 @@ Partial Public Class frmMain
 
         ' The address box autocompletes from the same History collection that wb_DocumentCompleted
         ' appends to.
-        ComboBox1.AutoCompleteCustomSource = My.Settings.History
+        AddressBar.AutoCompleteCustomSource = My.Settings.History
         Try
 
 
@@ -304,17 +304,17 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub CanGoBackAndForward()
         If wb.CanGoBack Then
-            Button1.Enabled = True
+            BackToolStripMenuItem.Enabled = True
             BackToolStripMenuItem1.Enabled = True
         Else
-            Button1.Enabled = False
+            BackToolStripMenuItem.Enabled = False
             BackToolStripMenuItem1.Enabled = False
         End If
         If wb.CanGoForward Then
-            Button2.Enabled = True
+            ForwardToolStripMenuItem.Enabled = True
             ForwardToolStripMenuItem1.Enabled = True
         Else
-            Button2.Enabled = False
+            ForwardToolStripMenuItem.Enabled = False
             ForwardToolStripMenuItem1.Enabled = False
         End If
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class frmMain
                 NotifyIcon1.BalloonTipText = wb.DocumentTitle
                 NotifyIcon1.ShowBalloonTip(3000)
             End If
-            ComboBox1.Text = wb.Url.ToString()
+            AddressBar.Text = wb.Url.ToString()
 
         Catch ex As Exception
 
@@ -345,12 +345,12 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub wb_CanGoBackChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles wb.CanGoBackChanged
-        Button1.Enabled = wb.CanGoBack
+        BackToolStripMenuItem.Enabled = wb.CanGoBack
         BackToolStripMenuItem1.Enabled = wb.CanGoBack
     End Sub
 
     Private Sub wb_CanGoForwardChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles wb.CanGoForwardChanged
-        Button2.Enabled = wb.CanGoForward
+        ForwardToolStripMenuItem.Enabled = wb.CanGoForward
         ForwardToolStripMenuItem1.Enabled = wb.CanGoForward
     End Sub
 
@@ -358,7 +358,7 @@ Partial Public Class frmMain
         oDoc = wb.Document
         Try
 
-            ComboBox1.Text = wb.Url.ToString()
+            AddressBar.Text = wb.Url.ToString()
             If My.Settings.ShowDocumentTitleOnSystemTrayIcon = True Then
                 NotifyIcon1.BalloonTipTitle = "PritaZa"
                 NotifyIcon1.BalloonTipText = wb.DocumentTitle

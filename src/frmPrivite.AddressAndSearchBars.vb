@@ -74,15 +74,15 @@ Partial Public Class frmPrivite
     End Sub
 
     Private Sub CutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem1.Click
-        ComboBox1.Cut()
+        AddressBar.Cut()
     End Sub
 
     Private Sub CopyToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem2.Click
-        ComboBox1.Copy()
+        AddressBar.Copy()
     End Sub
 
     Private Sub PasteToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem2.Click
-        ComboBox1.Paste()
+        AddressBar.Paste()
     End Sub
 
     Private Sub CutToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem2.Click

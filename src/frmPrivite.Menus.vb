@@ -63,24 +63,24 @@ Partial Public Class frmPrivite
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub ComboBox1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.Click
+    Private Sub AddressBar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddressBar.Click
         ' The setting is reapplied on every click, so a change made in options takes effect
         ' without a restart.
         If My.Settings.suggest = True Then
-            Me.ComboBox1.AutoCompleteMode = AutoCompleteMode.Suggest
-            Me.ComboBox1.AutoCompleteSource = AutoCompleteSource.HistoryList
+            Me.AddressBar.AutoCompleteMode = AutoCompleteMode.Suggest
+            Me.AddressBar.AutoCompleteSource = AutoCompleteSource.HistoryList
         Else
-            Me.ComboBox1.AutoCompleteMode = AutoCompleteMode.None
-            Me.ComboBox1.AutoCompleteSource = AutoCompleteSource.None
+            Me.AddressBar.AutoCompleteMode = AutoCompleteMode.None
+            Me.AddressBar.AutoCompleteSource = AutoCompleteSource.None
         End If
     End Sub
 
-    Private Sub AddressBar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox1.KeyDown
+    Private Sub AddressBar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AddressBar.KeyDown
         Try
             ' KeyData includes modifiers, so only a plain Enter navigates here. Shift+Enter does
             ' not.
             If e.KeyData = Keys.Enter Then
-                Me.wb.Navigate(Me.ComboBox1.Text)
+                Me.wb.Navigate(Me.AddressBar.Text)
                 e.SuppressKeyPress = True
             End If
         Catch ex As Exception
@@ -129,8 +129,8 @@ Partial Public Class frmPrivite
 
     Private Sub BookmarkThisPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMnuAddBookmarks.Click, ToolStripMenuItem8.Click
         ' The address-bar text is stored, which may differ from wb.Url if the user has edited it.
-        My.Settings.BookmarksMenu.Add(Me.ComboBox1.Text)
-        Me.BookmarksToolStripMenuItem.DropDownItems.Add(Me.ComboBox1.Text)
+        My.Settings.BookmarksMenu.Add(Me.AddressBar.Text)
+        Me.BookmarksToolStripMenuItem.DropDownItems.Add(Me.AddressBar.Text)
         My.Settings.Save()
         NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
         NotifyIcon1.BalloonTipTitle = "Lanvira Privite Websurf"
@@ -219,13 +219,13 @@ Partial Public Class frmPrivite
             ' nothing.
             WindowState = FormWindowState.Normal
             WindowState = FormWindowState.Maximized
-            ToolStripButton6.Visible = True
+            ExitFullScreenToolStripMenuItem.Visible = True
             FullScreenToolStripMenuItem.Text = "Exit Full Screen"
         ElseIf FullScreenToolStripMenuItem.Text = "Exit Full Screen" Then
             ' Leaving full screen restores the border but not the window state, so the form stays
             ' maximized.
             FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
-            ToolStripButton6.Visible = False
+            ExitFullScreenToolStripMenuItem.Visible = False
             FullScreenToolStripMenuItem.Text = "Full Screen"
         End If
     End Sub
@@ -263,19 +263,19 @@ Partial Public Class frmPrivite
     Private Sub DocumentExplorer_Show(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumentExplorerToolStripMenuItem.Click
         wb.ShowDocumentExplorer()
     End Sub
-    Private Sub TextBox1_TextChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged
+    Private Sub AddressBar_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddressBar.TextChanged
         Try
             ' The bar turns green whenever "https" appears anywhere in the text, not only as the
             ' scheme.
-            If ComboBox1.Text.Contains("https") Then
-                ComboBox1.BackColor = Color.LightGreen
+            If AddressBar.Text.Contains("https") Then
+                AddressBar.BackColor = Color.LightGreen
             Else
-                ComboBox1.BackColor = Color.White
+                AddressBar.BackColor = Color.White
             End If
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub GrabAllImages(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+    Private Sub GrabAllImages(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrabAllImagesToolStripMenuItem.Click
         Dim frm As New frmImageGrabber
         frm.Show()
 
@@ -298,11 +298,11 @@ Partial Public Class frmPrivite
     Private Sub Cookies_Show(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cookies.Click
         frmCookies.Show()
     End Sub
-    Private Sub ExitFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+    Private Sub ExitFullScreen(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitFullScreenToolStripMenuItem.Click
         FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
         Panel1.Visible = True
         FullScreenToolStripMenuItem.Text = "Full Screen"
-        ToolStripButton6.Visible = False
+        ExitFullScreenToolStripMenuItem.Visible = False
     End Sub
     Private Sub oDoc_MouseDown(ByVal sender As System.Object, _
                             ByVal e As System.Windows.Forms.HtmlElementEventArgs) Handles oDoc.MouseDown
@@ -368,7 +368,7 @@ Partial Public Class frmPrivite
 
     End Sub
     Private Sub CopyURL(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Clipboard.SetText(Me.ComboBox1.Text)
+        Clipboard.SetText(Me.AddressBar.Text)
     End Sub
     Private Sub WwwnsurfwebbrowserbizToolStripMenuItem_MouseEnter(sender As System.Object, e As System.EventArgs)
     End Sub
@@ -506,10 +506,10 @@ Partial Public Class frmPrivite
         End Try
     End Sub
 
-    Private Sub BackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub BackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackToolStripMenuItem.Click
         wb.GoBack()
     End Sub
-    Private Sub ForwardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub ForwardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForwardToolStripMenuItem.Click
         wb.GoForward()
     End Sub
     Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click, RefreshToolStripMenuItem1.Click

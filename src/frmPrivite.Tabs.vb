@@ -12,7 +12,7 @@ Partial Public Class frmPrivite
 
         ChangeIcon()
 
-        ComboBox1.Text = wb.Url.ToString
+        AddressBar.Text = wb.Url.ToString
         Me.Text = wb.DocumentTitle & " - Lanvira Privite Websurf"
 
         TabControl1.SelectedTab.Text = wb.DocumentTitle
@@ -79,7 +79,7 @@ Partial Public Class frmPrivite
         End If
 
 
-        ComboBox1.AutoCompleteCustomSource = My.Settings.History
+        AddressBar.AutoCompleteCustomSource = My.Settings.History
 
         Try
             Dim _ItemSize As Size = TabControl1.ItemSize
@@ -281,18 +281,18 @@ Partial Public Class frmPrivite
         ' Back and forward are refreshed here when the tab changes. The CanGo…Changed handlers
         ' only fire for the browser currently in wb.
         If wb.CanGoBack = True Then
-            Button1.Enabled = True
+            BackToolStripMenuItem.Enabled = True
             BackToolStripMenuItem1.Enabled = True
         Else
-            Button1.Enabled = False
+            BackToolStripMenuItem.Enabled = False
             BackToolStripMenuItem1.Enabled = False
         End If
 
         If wb.CanGoForward = True Then
-            Button2.Enabled = True
+            ForwardToolStripMenuItem.Enabled = True
             ForwardToolStripMenuItem1.Enabled = True
         Else
-            Button2.Enabled = False
+            ForwardToolStripMenuItem.Enabled = False
             ForwardToolStripMenuItem1.Enabled = False
         End If
 
@@ -320,7 +320,7 @@ Partial Public Class frmPrivite
                 NotifyIcon1.ShowBalloonTip(3000)
             End If
 
-            ComboBox1.Text = wb.Url.ToString
+            AddressBar.Text = wb.Url.ToString
         Catch ex As Exception
 
         End Try
@@ -329,13 +329,13 @@ Partial Public Class frmPrivite
     End Sub
 
     Private Sub wb_CanGoBackChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wb.CanGoBackChanged
-        Button1.Enabled = wb.CanGoBack
+        BackToolStripMenuItem.Enabled = wb.CanGoBack
         BackToolStripMenuItem1.Enabled = wb.CanGoBack
 
     End Sub
 
     Private Sub wb_CanGoForwardChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wb.CanGoForwardChanged
-        Button2.Enabled = wb.CanGoForward
+        ForwardToolStripMenuItem.Enabled = wb.CanGoForward
         ForwardToolStripMenuItem1.Enabled = wb.CanGoForward
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class frmPrivite
 
         oDoc = wb.Document
         Try
-            ComboBox1.Text = wb.Url.ToString
+            AddressBar.Text = wb.Url.ToString
 
 
             If My.Settings.ShowDocumentTitleOnSystemTrayIcon = True Then

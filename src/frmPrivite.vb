@@ -74,20 +74,12 @@ Partial Public Class frmPrivite
     Friend WithEvents FlyingThingsOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    ''' <summary>
-    ''' Despite its name, this field is typed as a TextBox, so ComboBox members such as Items are
-    ''' not available on it.
-    ''' </summary>
-    Friend WithEvents ComboBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents AddressBar As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ExtrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CalculatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EjectMyCDDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' This is a ToolStripMenuItem, not a ToolStripButton. It raises the menu-item events and has
-    ''' the menu-item members.
-    ''' </summary>
-    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrabAllImagesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OpenLinkInANewTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -17,7 +17,7 @@ Public Class BrowserWindowTests
         OnUI(Sub()
                  Dim main As frmMain = StartMain()
                  main.NewTabToolStripMenuItem.PerformClick()
-                 WaitFor(Function() main.ComboBox1.Text.EndsWith("tab.htm"), "a new tab opens tab.htm")
+                 WaitFor(Function() main.AddressBar.Text.EndsWith("tab.htm"), "a new tab opens tab.htm")
                  main.AddTabToolStripMenuItem.PerformClick()
                  Assert.Equal({"Page Not Found", "New Tab", "Untitled"}, main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
                  Dim r As Rectangle = main.TabControl1.GetTabRect(1)
@@ -42,13 +42,13 @@ Public Class BrowserWindowTests
                  main.FullScreenToolStripMenuItem.PerformClick()
                  Assert.Equal(FormBorderStyle.None, main.FormBorderStyle)
                  Assert.Equal("Exit Full Screen", main.FullScreenToolStripMenuItem.Text)
-                 Assert.True(main.ToolStripButton6.Available)
+                 Assert.True(main.ExitFullScreenToolStripMenuItem.Available)
                  main.FullScreenToolStripMenuItem.PerformClick()
                  Assert.Equal(FormBorderStyle.Sizable, main.FormBorderStyle)
                  Assert.Equal("Full Screen", main.FullScreenToolStripMenuItem.Text)
-                 Assert.False(main.ToolStripButton6.Available)
+                 Assert.False(main.ExitFullScreenToolStripMenuItem.Available)
                  main.FullScreenToolStripMenuItem.PerformClick()
-                 main.ToolStripButton6.PerformClick()
+                 main.ExitFullScreenToolStripMenuItem.PerformClick()
                  Assert.Equal(FormBorderStyle.Sizable, main.FormBorderStyle)
                  Assert.Equal("Full Screen", main.FullScreenToolStripMenuItem.Text)
              End Sub)
@@ -74,10 +74,10 @@ Public Class BrowserWindowTests
     Public Sub AddressBarTurnsGreenForHttps()
         OnUI(Sub()
                  Dim main As frmMain = StartMain()
-                 main.ComboBox1.Text = "https://secure.example/"
-                 Assert.Equal(Color.LightGreen, main.ComboBox1.BackColor)
-                 main.ComboBox1.Text = "http://plain.example/"
-                 Assert.Equal(Color.White, main.ComboBox1.BackColor)
+                 main.AddressBar.Text = "https://secure.example/"
+                 Assert.Equal(Color.LightGreen, main.AddressBar.BackColor)
+                 main.AddressBar.Text = "http://plain.example/"
+                 Assert.Equal(Color.White, main.AddressBar.BackColor)
              End Sub)
     End Sub
 
@@ -85,7 +85,7 @@ Public Class BrowserWindowTests
     Public Sub BookmarkThisPageAndManualAdd()
         OnUI(Sub()
                  Dim main As frmMain = StartMain()
-                 Dim page As String = main.ComboBox1.Text
+                 Dim page As String = main.AddressBar.Text
                  main.tsMnuAddBookmarks.PerformClick()
                  Assert.Equal({page}, Settings.BookmarksMenu.Cast(Of String))
                  Assert.Contains(main.BookmarksToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = page)

@@ -4,8 +4,8 @@ Imports PritaZa
 Public Class BrowsingTests
     Private Shared Sub Load(ByVal main As frmMain, ByVal url As String, ByVal title As String)
         Pages(url) = Page(title, "<p>" & title & " text</p>")
-        Go(main.ComboBox1, url)
-        WaitFor(Function() main.ComboBox1.Text = url AndAlso main.wb.DocumentTitle = title, "the page " & url & " loads")
+        Go(main.AddressBar, url)
+        WaitFor(Function() main.AddressBar.Text = url AndAlso main.wb.DocumentTitle = title, "the page " & url & " loads")
     End Sub
 
     <Fact>
@@ -26,10 +26,10 @@ Public Class BrowsingTests
                  Pages("http://mine.example/") = Page("Mine", "")
                  Dim main As frmMain = StartMain()
                  main.HomeToolStripMenuItem.PerformClick()
-                 WaitFor(Function() main.ComboBox1.Text = "http://www.browser-home.example/startpage")
+                 WaitFor(Function() main.AddressBar.Text = "http://www.browser-home.example/startpage")
                  Settings.Homepage = "http://mine.example/"
                  main.HomeToolStripMenuItem.PerformClick()
-                 WaitFor(Function() main.ComboBox1.Text = "http://mine.example/")
+                 WaitFor(Function() main.AddressBar.Text = "http://mine.example/")
              End Sub)
     End Sub
 
@@ -72,7 +72,7 @@ Public Class BrowsingTests
                  Pages("http://fav.example/") = Page("Fav", "")
                  Dim main As frmMain = StartMain(Sub() Settings.BookmarksMenu.Add("http://fav.example/"))
                  main.BookmarksToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "http://fav.example/").PerformClick()
-                 WaitFor(Function() main.ComboBox1.Text = "http://fav.example/")
+                 WaitFor(Function() main.AddressBar.Text = "http://fav.example/")
              End Sub)
     End Sub
 
@@ -85,10 +85,10 @@ Public Class BrowsingTests
                  ' Back and Forward are enabled from the browser's history when the page's menu opens.
                  Raise(main.ContextMenuStrip1, "OnOpening", New ComponentModel.CancelEventArgs())
                  main.BackToolStripMenuItem1.PerformClick()
-                 WaitFor(Function() main.ComboBox1.Text = "http://one.example/")
+                 WaitFor(Function() main.AddressBar.Text = "http://one.example/")
                  Raise(main.ContextMenuStrip1, "OnOpening", New ComponentModel.CancelEventArgs())
                  main.ForwardToolStripMenuItem1.PerformClick()
-                 WaitFor(Function() main.ComboBox1.Text = "http://two.example/")
+                 WaitFor(Function() main.AddressBar.Text = "http://two.example/")
              End Sub)
     End Sub
 
@@ -100,7 +100,7 @@ Public Class BrowsingTests
                  Load(main, "http://two.example/", "Two")
                  WaitFor(Function() main.Text = "Two - PritaZa", main.Text)
                  Assert.Equal("Two", main.TabControl1.SelectedTab.Text)
-                 Assert.True(main.Button1.Enabled)
+                 Assert.True(main.BackToolStripMenuItem.Enabled)
                  Load(main, "http://long.example/", "A Title That Runs Past Thirty Characters")
                  WaitFor(Function() main.TabControl1.SelectedTab.Text = "A Title That Runs Past Thirty ...", main.TabControl1.SelectedTab.Text)
              End Sub)
@@ -111,7 +111,7 @@ Public Class BrowsingTests
         OnUI(Sub()
                  Pages("http://bad.example/") = Page("Bad", "")
                  Dim main As frmMain = StartMain(Sub() Settings.BlockedSites.Add("http://bad.example"))
-                 Go(main.ComboBox1, "http://bad.example/")
+                 Go(main.AddressBar, "http://bad.example/")
                  WaitFor(Function() main.wb.DocumentText.Contains("This site is blocked"))
                  Application.DoEvents()
                  Assert.DoesNotContain("http://bad.example/", Requests)
@@ -129,7 +129,7 @@ Public Class BrowsingTests
                                               shown = CType(box, frmDownload).txtURL.Text
                                               box.Close()
                                           End Sub)
-                 Go(main.ComboBox1, "http://files.example/setup.exe")
+                 Go(main.AddressBar, "http://files.example/setup.exe")
                  WaitFor(Function() shown = "http://files.example/setup.exe", "the download manager opens")
                  ' A link that would open a new window, in either browser window.
                  For Each browser As exBrowser In {main.wb, DialogTests.OpenPrivate(main).wb}
@@ -143,7 +143,7 @@ Public Class BrowsingTests
                      Assert.Equal("http://files.example/tool.zip", shown)
                  Next
                  Settings.UseDLManager = False
-                 Go(main.ComboBox1, "http://files.example/setup.exe")
+                 Go(main.AddressBar, "http://files.example/setup.exe")
                  WaitFor(Function() main.wb.DocumentText = "MZ", "without the manager the address loads")
              End Sub)
     End Sub
@@ -164,7 +164,7 @@ Public Class BrowsingTests
                  ' A blank page has no text to copy.
                  viewer.Close()
                  Pages("http://blank.example/") = ""
-                 Go(main.ComboBox1, "http://blank.example/")
+                 Go(main.AddressBar, "http://blank.example/")
                  WaitFor(Function() main.wb.DocumentText = "", "the blank page loads")
                  main.SourceToolStripMenuItem.PerformClick()
                  viewer = Opened(Of Source)()
@@ -184,13 +184,13 @@ Public Class BrowsingTests
                  Dim main As frmMain = StartMain()
                  ' Before a new tab's page has loaded there is nothing to grab.
                  main.NewTabToolStripMenuItem.PerformClick()
-                 main.ToolStripButton7.PerformClick()
+                 main.GrabAllImagesToolStripMenuItem.PerformClick()
                  Opened(Of frmImageGrabber)().btnStart.PerformClick()
                  Opened(Of frmImageGrabber)().Close()
                  Pages("http://pics.example/") = Page("Pics", "<img src=""http://pics.example/a.png""><img src=""http://pics.example/a.png"">")
-                 Go(main.ComboBox1, "http://pics.example/")
+                 Go(main.AddressBar, "http://pics.example/")
                  WaitFor(Function() main.wb.DocumentTitle = "Pics")
-                 main.ToolStripButton7.PerformClick()
+                 main.GrabAllImagesToolStripMenuItem.PerformClick()
                  Dim grabber As frmImageGrabber = Opened(Of frmImageGrabber)()
                  Dim folder As String = Path.Combine(Path.GetTempPath(), "pritaza-images")
                  If Directory.Exists(folder) Then Directory.Delete(folder, True)
@@ -235,8 +235,8 @@ Public Class BrowsingTests
         OnUI(Sub()
                  Dim main As frmMain = StartMain()
                  Load(main, "http://fine.example/", "Fine")
-                 Go(main.ComboBox1, "http://down.example/")
-                 WaitFor(Function() main.ComboBox1.Text.EndsWith("error.htm") AndAlso main.wb.DocumentText.Contains("could not be loaded"), main.ComboBox1.Text & "|" & main.wb.DocumentTitle & "|" & main.wb.DocumentText)
+                 Go(main.AddressBar, "http://down.example/")
+                 WaitFor(Function() main.AddressBar.Text.EndsWith("error.htm") AndAlso main.wb.DocumentText.Contains("could not be loaded"), main.AddressBar.Text & "|" & main.wb.DocumentTitle & "|" & main.wb.DocumentText)
              End Sub)
     End Sub
 
@@ -245,7 +245,7 @@ Public Class BrowsingTests
         OnUI(Sub()
                  Pages("http://secret.example/") = Page("Secret", "")
                  Dim privateWindow As frmPrivite = DialogTests.OpenPrivate(StartMain())
-                 Go(privateWindow.ComboBox1, "http://secret.example/")
+                 Go(privateWindow.AddressBar, "http://secret.example/")
                  WaitFor(Function() privateWindow.wb.DocumentTitle = "Secret")
                  privateWindow.SourceToolStripMenuItem.PerformClick()
                  Assert.Contains("<title>Secret</title>", Opened(Of Source)().TextBox1.Text)

@@ -59,7 +59,7 @@ Public Class DialogTests
                  Assert.Contains("http://old.example/page", history.lstHistory.Items.Cast(Of String))
                  history.lstHistory.SelectedItem = "http://old.example/page"
                  Raise(history.lstHistory, "OnDoubleClick", EventArgs.Empty)
-                 WaitFor(Function() main.ComboBox1.Text = "http://old.example/page", "the page opens in the main window")
+                 WaitFor(Function() main.AddressBar.Text = "http://old.example/page", "the page opens in the main window")
              End Sub)
     End Sub
 
@@ -113,11 +113,11 @@ Public Class DialogTests
                                     CType(box, frmDownload).btnDownload.PerformClick()
                                 End Sub
                  WhenShown("frmDownload", download)
-                 Go(main.ComboBox1, "http://files.example/tool.zip")
+                 Go(main.AddressBar, "http://files.example/tool.zip")
                  WaitFor(Function() said.Count = 1 AndAlso Opened(Of frmDownload)() Is Nothing)
                  Assert.Equal("PK tool", File.ReadAllText(saved))
                  WhenShown("frmDownload", download)
-                 Go(main.ComboBox1, "http://files.example/missing.zip")
+                 Go(main.AddressBar, "http://files.example/missing.zip")
                  WaitFor(Function() said.Count = 2 AndAlso Opened(Of frmDownload)() Is Nothing)
                  Assert.NotEqual(said(0), said(1))
                  Assert.Contains("404", said(1))

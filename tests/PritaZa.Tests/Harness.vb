@@ -114,7 +114,7 @@ Friend Module Harness
         main.Show()
         ' The main tab opens the command line, here the test host's, which is no address: the
         ' program puts its error page in its place.
-        WaitFor(Function() main.ComboBox1.Text.EndsWith("error.htm"), "the main tab settles")
+        WaitFor(Function() main.AddressBar.Text.EndsWith("error.htm"), "the main tab settles")
         Return main
     End Function
 

@@ -28,7 +28,7 @@ Partial Class frmCookies
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton
         Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton
         Me.Panel1 = New System.Windows.Forms.Panel
-        Me.tvCokies = New System.Windows.Forms.TreeView
+        Me.tvCookies = New System.Windows.Forms.TreeView
         Me.ToolStrip1.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -74,7 +74,7 @@ Partial Class frmCookies
         '
         'Panel1
         '
-        Me.Panel1.Controls.Add(Me.tvCokies)
+        Me.Panel1.Controls.Add(Me.tvCookies)
         Me.Panel1.Controls.Add(Me.ToolStrip1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
@@ -82,13 +82,13 @@ Partial Class frmCookies
         Me.Panel1.Size = New System.Drawing.Size(231, 525)
         Me.Panel1.TabIndex = 6
         '
-        'tvCokies
+        'tvCookies
         '
-        Me.tvCokies.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.tvCokies.Location = New System.Drawing.Point(0, 25)
-        Me.tvCokies.Name = "tvCokies"
-        Me.tvCokies.Size = New System.Drawing.Size(231, 500)
-        Me.tvCokies.TabIndex = 3
+        Me.tvCookies.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tvCookies.Location = New System.Drawing.Point(0, 25)
+        Me.tvCookies.Name = "tvCookies"
+        Me.tvCookies.Size = New System.Drawing.Size(231, 500)
+        Me.tvCookies.TabIndex = 3
         '
         'frmCookies
         '
@@ -115,5 +115,5 @@ Partial Class frmCookies
     Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents tvCokies As System.Windows.Forms.TreeView
+    Friend WithEvents tvCookies As System.Windows.Forms.TreeView
 End Class

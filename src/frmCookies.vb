@@ -1,6 +1,6 @@
 Public Class frmCookies
 
-    Private Sub frmCockies_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCookies_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Dim dirInfo As System.IO.FileInfo
         Dim strIndex As String
         Dim cookiesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.Cookies)
@@ -16,7 +16,7 @@ Public Class frmCookies
                 trNode.Tag = strIndex
                 trNode.ImageIndex = 0
                 trNode.SelectedImageIndex = 0
-                tvCokies.Nodes.Add(trNode)
+                tvCookies.Nodes.Add(trNode)
             End If
         Next
     End Sub
@@ -31,19 +31,19 @@ Public Class frmCookies
         End Try
     End Sub
 
-    Private Sub tvCokies_NodeMouseClick(sender As Object, e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvCokies.NodeMouseClick
+    Private Sub tvCookies_NodeMouseClick(sender As Object, e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvCookies.NodeMouseClick
         If e.Button = MouseButtons.Left Then
             ViewCookie(e.Node)
         Else
             ' Right-click selects the node without loading its contents; selecting still enables
             ' Delete Selected.
-            tvCokies.SelectedNode = e.Node
+            tvCookies.SelectedNode = e.Node
         End If
     End Sub
 
     Dim SelNode As TreeNode
 
-    Private Sub tvCokies_AfterSelect(sender As Object, e As System.Windows.Forms.TreeViewEventArgs) Handles tvCokies.AfterSelect
+    Private Sub tvCookies_AfterSelect(sender As Object, e As System.Windows.Forms.TreeViewEventArgs) Handles tvCookies.AfterSelect
         SelNode = e.Node
         ToolStripButton2.Enabled = True
     End Sub
@@ -60,7 +60,7 @@ Public Class frmCookies
                     Next
                     ' This is reached only if every delete succeeded; any failure is caught
                     ' silently.
-                    tvCokies.Nodes.Clear()
+                    tvCookies.Nodes.Clear()
                 Catch ex As Exception
                 End Try
         End Select
@@ -74,13 +74,13 @@ Public Class frmCookies
     Private Sub DeleteSelectedCookie()
         Try
             If Not IsNothing(SelNode) Then
-                Select Case MessageBox.Show("Are You Sure That You want to Delete Cookie" & CStr(tvCokies.SelectedNode.Text) & "?", _
+                Select Case MessageBox.Show("Are You Sure That You want to Delete Cookie" & CStr(tvCookies.SelectedNode.Text) & "?", _
                                             "Confirm Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
                     Case Windows.Forms.DialogResult.Yes
                         ' The file is deleted before the node is removed, so a failed delete
                         ' leaves the node listed.
                         System.IO.File.Delete(SelNode.Tag)
-                        tvCokies.SelectedNode.Remove()
+                        tvCookies.SelectedNode.Remove()
                 End Select
             End If
         Catch ex As Exception

@@ -13,7 +13,7 @@ Public Class frmHistory
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub hisstory_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmHistory_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ListBox1.Items.Clear()
     End Sub
 
@@ -22,7 +22,7 @@ Public Class frmHistory
     ''' default in the designer.
     ''' Keep the two in step if either changes.
     ''' </summary>
-    Private Sub hisstory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ListBox1.Items.Clear()
         ' Class id of the Windows shell automation object (Shell.Application), created late
         ' through COM.

@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     'What happens when user wants to open a new window in a new tab.
-    Private Sub wb_NewWindow3(ByVal sender As Object, ByVal e As exBrowser.WebBrowserNewWindowExtendedEventArgs) Handles wb.NewWindowExtended
+    Private Sub wb_NewWindowExtended(ByVal sender As Object, ByVal e As exBrowser.WebBrowserNewWindowExtendedEventArgs) Handles wb.NewWindowExtended
 
         ' A URL whose ending matches a download type is handed to a new download form instead of
         ' opening in a tab or being treated as a pop-up.
@@ -256,7 +256,7 @@ Partial Public Class frmMain
 
         'different items visible when the status has a link
     End Sub
-    Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
         Try
             frmOptions.ShowDialog(Me)
         Catch ex As Exception
@@ -315,7 +315,7 @@ Partial Public Class frmMain
 
         End Try
     End Sub
-    Private Sub Copy2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         Try
             wb.Document.ExecCommand("Copy", False, System.DBNull.Value)
         Catch ex As Exception
@@ -323,7 +323,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub Paste2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         Try
             wb.Document.ExecCommand("Paste", False, System.DBNull.Value)
         Catch ex As Exception

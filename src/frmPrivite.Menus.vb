@@ -1,7 +1,7 @@
 Partial Public Class frmPrivite
     Inherits Form
 
-    Private Sub wb_NewWindow3(ByVal sender As Object, ByVal e As exBrowser.WebBrowserNewWindowExtendedEventArgs) Handles wb.NewWindowExtended
+    Private Sub wb_NewWindowExtended(ByVal sender As Object, ByVal e As exBrowser.WebBrowserNewWindowExtendedEventArgs) Handles wb.NewWindowExtended
         If My.Settings.UseDLManager Then
             For Each filetypes As String In My.Settings.FilesTODL
                 ' This is a case-sensitive suffix match. The first matching entry wins and ends
@@ -184,7 +184,7 @@ Partial Public Class frmPrivite
         BackToolStripMenuItem1.Enabled = wb.CanGoBack
         ForwardToolStripMenuItem1.Enabled = wb.CanGoForward
     End Sub
-    Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
         Try
             frmOptions.ShowDialog(Me)
         Catch ex As Exception
@@ -236,13 +236,13 @@ Partial Public Class frmPrivite
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub Copy2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         Try
             wb.Document.ExecCommand("Copy", False, DBNull.Value)
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub Paste2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         Try
             wb.Document.ExecCommand("Paste", False, DBNull.Value)
         Catch ex As Exception

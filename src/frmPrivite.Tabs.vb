@@ -35,7 +35,7 @@ Partial Public Class frmPrivite
 
     End Sub
 
-    Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPrivite_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A single open tab closes without any prompt.
         If Me.TabControl1.TabPages.Count = 1 Then Exit Sub
         If My.Settings.Warn = True Then
@@ -52,7 +52,7 @@ Partial Public Class frmPrivite
         End If
     End Sub
 
-    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPrivite_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If My.Settings.Update = 1 Then
             ' A check that cannot reach the server is skipped, so the window still opens.

@@ -28,8 +28,8 @@ Partial Class Calculator
         Me.btnMult = New System.Windows.Forms.Button()
         Me.btnDivide = New System.Windows.Forms.Button()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
+        Me.btnIntDivide = New System.Windows.Forms.Button()
+        Me.btnSqrt = New System.Windows.Forms.Button()
         Me.btn1 = New System.Windows.Forms.Button()
         Me.btn2 = New System.Windows.Forms.Button()
         Me.btn3 = New System.Windows.Forms.Button()
@@ -50,7 +50,7 @@ Partial Class Calculator
         Me.memre = New System.Windows.Forms.Button()
         Me.memclear = New System.Windows.Forms.Button()
         Me.plumin = New System.Windows.Forms.Button()
-        Me.Button7 = New System.Windows.Forms.Button()
+        Me.btnEquals = New System.Windows.Forms.Button()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -102,23 +102,23 @@ Partial Class Calculator
         Me.TextBox1.Text = "0"
         Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'Button5
+        'btnIntDivide
         '
-        Me.Button5.Location = New System.Drawing.Point(280, 73)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(45, 32)
-        Me.Button5.TabIndex = 4
-        Me.Button5.Text = "\"
-        Me.Button5.UseVisualStyleBackColor = True
+        Me.btnIntDivide.Location = New System.Drawing.Point(280, 73)
+        Me.btnIntDivide.Name = "btnIntDivide"
+        Me.btnIntDivide.Size = New System.Drawing.Size(45, 32)
+        Me.btnIntDivide.TabIndex = 4
+        Me.btnIntDivide.Text = "\"
+        Me.btnIntDivide.UseVisualStyleBackColor = True
         '
-        'Button6
+        'btnSqrt
         '
-        Me.Button6.Location = New System.Drawing.Point(176, 224)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(46, 31)
-        Me.Button6.TabIndex = 5
-        Me.Button6.Text = "SQRT"
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.btnSqrt.Location = New System.Drawing.Point(176, 224)
+        Me.btnSqrt.Name = "btnSqrt"
+        Me.btnSqrt.Size = New System.Drawing.Size(46, 31)
+        Me.btnSqrt.TabIndex = 5
+        Me.btnSqrt.Text = "SQRT"
+        Me.btnSqrt.UseVisualStyleBackColor = True
         '
         'btn1
         '
@@ -299,14 +299,14 @@ Partial Class Calculator
         Me.plumin.Text = "+/-"
         Me.plumin.UseVisualStyleBackColor = True
         '
-        'Button7
+        'btnEquals
         '
-        Me.Button7.Location = New System.Drawing.Point(281, 149)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(46, 105)
-        Me.Button7.TabIndex = 26
-        Me.Button7.Text = "="
-        Me.Button7.UseVisualStyleBackColor = True
+        Me.btnEquals.Location = New System.Drawing.Point(281, 149)
+        Me.btnEquals.Name = "btnEquals"
+        Me.btnEquals.Size = New System.Drawing.Size(46, 105)
+        Me.btnEquals.TabIndex = 26
+        Me.btnEquals.Text = "="
+        Me.btnEquals.UseVisualStyleBackColor = True
         '
         'PictureBox1
         '
@@ -323,7 +323,7 @@ Partial Class Calculator
         Me.BackColor = System.Drawing.Color.Gainsboro
         Me.ClientSize = New System.Drawing.Size(336, 273)
         Me.Controls.Add(Me.PictureBox1)
-        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.btnEquals)
         Me.Controls.Add(Me.plumin)
         Me.Controls.Add(Me.memclear)
         Me.Controls.Add(Me.memre)
@@ -344,8 +344,8 @@ Partial Class Calculator
         Me.Controls.Add(Me.btn3)
         Me.Controls.Add(Me.btn2)
         Me.Controls.Add(Me.btn1)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.btnSqrt)
+        Me.Controls.Add(Me.btnIntDivide)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.btnDivide)
         Me.Controls.Add(Me.btnMult)
@@ -368,8 +368,8 @@ Partial Class Calculator
     Friend WithEvents btnMult As System.Windows.Forms.Button
     Friend WithEvents btnDivide As System.Windows.Forms.Button
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents btnIntDivide As System.Windows.Forms.Button
+    Friend WithEvents btnSqrt As System.Windows.Forms.Button
     Friend WithEvents btn1 As System.Windows.Forms.Button
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
@@ -390,6 +390,6 @@ Partial Class Calculator
     Friend WithEvents memre As System.Windows.Forms.Button
     Friend WithEvents memclear As System.Windows.Forms.Button
     Friend WithEvents plumin As System.Windows.Forms.Button
-    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents btnEquals As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 End Class

@@ -231,7 +231,7 @@ Public Class Calculator
     ''' <summary>
     ''' Works on the displayed value only and leaves prevOp and the subtotal untouched.
     ''' </summary>
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub btnSqrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSqrt.Click
         If Val(TextBox1.Text) < 0 Then
             TextBox1.Text = "Infinity : Invalid input"
             newNoStarted = False
@@ -242,11 +242,11 @@ Public Class Calculator
 
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub btnEquals_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEquals.Click
         op_Click("=")
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub btnIntDivide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIntDivide.Click
         op_Click("\")
     End Sub
 

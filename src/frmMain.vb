@@ -88,13 +88,13 @@ Partial Public Class frmMain
                 Dim WebRequestObject As HttpWebRequest = HttpWebRequest.Create("http://downloads.example/u/browserversion.txt")
                 Dim WebResponseObject As HttpWebResponse = WebRequestObject.GetResponse
                 Dim WebSource As StreamReader = New StreamReader(WebResponseObject.GetResponseStream)
-                Dim gotohome As String = WebSource.ReadToEnd
+                Dim latestVersion As String = WebSource.ReadToEnd
                 WebSource.Close()
-                Dim local As String = Application.ProductVersion
+                Dim currentVersion As String = Application.ProductVersion
 
                 ' The version check is a substring test, so the remote text may list several current
                 ' versions.
-                If gotohome.Contains(local) Then
+                If latestVersion.Contains(currentVersion) Then
                     MsgBox("You are up todate :D")
                 Else
                     wbupdate.ShowDialog()
@@ -215,8 +215,8 @@ Partial Public Class frmMain
                 wb.Navigate(ofd.FileName)
             End If
 
-        Catch blah As Exception
-            Throw New Exception(blah.Message.ToString())
+        Catch ex As Exception
+            Throw New Exception(ex.Message)
         End Try
 
     End Sub
@@ -262,13 +262,13 @@ Partial Public Class frmMain
         Dim OBrush As New SolidBrush(Color.Black)
 
 
-        Dim tabs = Me.TabControl1.GetTabRect(e.Index)
+        Dim ItemRect = Me.TabControl1.GetTabRect(e.Index)
         ' The text area starts 3 px in and 1 px higher, and is 12 px narrower, so centred titles
         ' stay clear of the close mark. For example, a 220 px tab gets a 208 px text area.
-        Dim tabiconrect As New RectangleF(tabs.Left + 3, tabs.Y + 3 - 4, tabs.Width - 12, tabs.Height - 0)
+        Dim TextRect As New RectangleF(ItemRect.Left + 3, ItemRect.Y - 1, ItemRect.Width - 12, ItemRect.Height)
 
 
-        e.Graphics.DrawImage(My.Resources.texture, tabs)
+        e.Graphics.DrawImage(My.Resources.texture, ItemRect)
         ' The close mark's position is the one that TabControl1_MouseDown tests for clicks.
         e.Graphics.DrawString("X", e.Font, Brushes.Red, e.Bounds.Right - 18, e.Bounds.Top + 6)
         e.DrawFocusRectangle()
@@ -279,7 +279,7 @@ Partial Public Class frmMain
         sFormat.Alignment = StringAlignment.Center
         sFormat.LineAlignment = StringAlignment.Center
 
-        e.Graphics.DrawString(TabControl1.TabPages(e.Index).Text, MainFont, OBrush, tabiconrect, sFormat)
+        e.Graphics.DrawString(TabControl1.TabPages(e.Index).Text, MainFont, OBrush, TextRect, sFormat)
         OBrush.Dispose()
         MainFont.Dispose()
         sFormat.Dispose()
@@ -383,9 +383,9 @@ Partial Public Class frmMain
         Me.Text = wb.DocumentTitle + " - PritaZa"
 
         Try
-            ' The string "30" is converted to a number for this comparison. A 45-character title
-            ' becomes its first 30 characters plus "...", which is 33 characters.
-            If wb.DocumentTitle.Length > "30" Then
+            ' A 45-character title becomes its first 30 characters plus "...", which is 33
+            ' characters.
+            If wb.DocumentTitle.Length > 30 Then
 
                 TabControl1.SelectedTab.Text = DirectCast(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentTitle.Substring(0, 30) + "..."
 
@@ -400,11 +400,11 @@ Partial Public Class frmMain
 
     Private Sub wb_NavigatingExtended(ByVal sender As Object, ByVal e As exBrowser.WebBrowserNavigatingExtendedEventArgs) Handles wb.NavigatingExtended
         If My.Settings.UseDLManager = True Then
-            For Each DLmanager In My.Settings.FilesTODL
+            For Each ext In My.Settings.FilesTODL
                 ' This is a plain suffix test on the full URL. ".zip" matches ".../f.zip" but not
                 ' ".../f.zip?x=1". A match cancels the navigation, opens the download window
                 ' modally, and skips the block list.
-                If e.Url.EndsWith(DLmanager) Then
+                If e.Url.EndsWith(ext) Then
 
                     e.Cancel = True
                     Dim fdownload As New frmDownload

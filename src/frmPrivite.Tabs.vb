@@ -60,12 +60,12 @@ Partial Public Class frmPrivite
                 Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://updates.example/browserversion.txt"), HttpWebRequest)
                 Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
                 Dim reader As New StreamReader(response.GetResponseStream())
-                Dim string1 As String = reader.ReadToEnd()
+                Dim latestVersion As String = reader.ReadToEnd()
                 reader.Close()
-                Dim string2 As String = Application.ProductVersion
+                Dim currentVersion As String = Application.ProductVersion
 
 
-                If string1.Contains(string2) Then
+                If latestVersion.Contains(currentVersion) Then
                     MsgBox("You are up todate :D")
                 Else
                     wbupdate.ShowDialog()
@@ -97,34 +97,34 @@ Partial Public Class frmPrivite
             Dim Url As String = Command()
 
 
-            Dim tabb As New exBrowser
-            Dim tabp As New TabPage
+            Dim browser As New exBrowser
+            Dim newTab As New TabPage
 
             ' Assigning wb makes this new browser the one whose events the form handles.
-            wb = tabb
+            wb = browser
             AppManager.CurrentBrowser = wb
-            tabb.Dock = DockStyle.Fill
+            browser.Dock = DockStyle.Fill
 
             If Url <> "" Then
                 ' A quoted command-line path such as "C:\a b.htm" arrives with its quotes, which
                 ' are stripped before navigating.
                 Url = Replace(Url, Chr(34), "")
-                tabb.Navigate(Url)
+                browser.Navigate(Url)
             Else
                 If My.Settings.Homepage = "" Then
-                    tabb.Navigate("http://startpage.example/startpage")
+                    browser.Navigate("http://startpage.example/startpage")
                 Else
-                    tabb.Navigate(My.Settings.Homepage)
+                    browser.Navigate(My.Settings.Homepage)
 
                 End If
 
             End If
 
-            tabp.Controls.Add(tabb)
-            TabControl1.TabPages.Add(tabp)
-            TabControl1.SelectedTab = tabp
-            tabp.Text = "Main"
-            TabControl1.SelectedTab = tabp
+            newTab.Controls.Add(browser)
+            TabControl1.TabPages.Add(newTab)
+            TabControl1.SelectedTab = newTab
+            newTab.Text = "Main"
+            TabControl1.SelectedTab = newTab
 
             LoadBookmarks()
 
@@ -136,29 +136,29 @@ Partial Public Class frmPrivite
 
     Private Sub NewTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewTabToolStripMenuItem.Click
 
-        Dim tabb As New exBrowser
-        Dim tabp As New TabPage
-        wb = tabb
-        tabb.Navigate(Windows.Forms.Application.StartupPath & "\tab.htm")
-        tabb.Dock = DockStyle.Fill
-        tabp.Text = "Untitled"
-        tabp.Controls.Add(tabb)
-        TabControl1.TabPages.Add(tabp)
-        TabControl1.SelectedTab = tabp
+        Dim browser As New exBrowser
+        Dim newTab As New TabPage
+        wb = browser
+        browser.Navigate(Windows.Forms.Application.StartupPath & "\tab.htm")
+        browser.Dock = DockStyle.Fill
+        newTab.Text = "Untitled"
+        newTab.Controls.Add(browser)
+        TabControl1.TabPages.Add(newTab)
+        TabControl1.SelectedTab = newTab
         i += 1
     End Sub
     Friend Sub AddTab(ByVal URL As String)
 
-        Dim tabb As New exBrowser
-        Dim tabp As New TabPage
+        Dim browser As New exBrowser
+        Dim newTab As New TabPage
 
-        tabb.Navigate(URL)
-        wb = tabb
-        tabb.Dock = DockStyle.Fill
-        tabp.Text = "Untitled"
-        tabp.Controls.Add(tabb)
-        TabControl1.TabPages.Add(tabp)
-        TabControl1.SelectedTab = tabp
+        browser.Navigate(URL)
+        wb = browser
+        browser.Dock = DockStyle.Fill
+        newTab.Text = "Untitled"
+        newTab.Controls.Add(browser)
+        TabControl1.TabPages.Add(newTab)
+        TabControl1.SelectedTab = newTab
         i += 1
 
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class frmPrivite
                 Exit Sub
             End If
         Catch ex As Exception
-            Throw New Exception(ex.Message.ToString)
+            Throw New Exception(ex.Message)
         End Try
     End Sub
 
@@ -222,9 +222,9 @@ Partial Public Class frmPrivite
     Private Sub TabControl1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
         Dim ItemRect As Rectangle = TabControl1.GetTabRect(e.Index)
 
-        ' The text box starts 1 px above the tab top (+3 - 4) and is 12 px narrower, which leaves
+        ' The text box starts 1 px above the tab top and is 12 px narrower, which leaves
         ' room for the drawn "X".
-        Dim TextRect As New RectangleF(ItemRect.Left + 3, ItemRect.Y + 3 - 4, ItemRect.Width - 12, ItemRect.Height - 0)
+        Dim TextRect As New RectangleF(ItemRect.Left + 3, ItemRect.Y - 1, ItemRect.Width - 12, ItemRect.Height)
 
         e.Graphics.DrawImage(My.Resources.Resources.texture, ItemRect)
         e.Graphics.DrawString("X",
@@ -245,7 +245,7 @@ Partial Public Class frmPrivite
         TabFont = New Font(Me.Font, FontStyle.Regular)
         stringF.Alignment = StringAlignment.Center
         stringF.LineAlignment = StringAlignment.Center
-        e.Graphics.DrawString(TabControl1.TabPages.Item(e.Index).Text, TabFont, CType(TabTextBrush, Brush), CType(TextRect, RectangleF), stringF)
+        e.Graphics.DrawString(TabControl1.TabPages.Item(e.Index).Text, TabFont, TabTextBrush, TextRect, stringF)
         TabTextBrush.Dispose()
         TabFont.Dispose()
         stringF.Dispose()
@@ -371,7 +371,7 @@ Partial Public Class frmPrivite
             ' Titles over 30 characters are cut to their first 30 plus "...". A 45-character title
             ' shows its first 30 characters and "...", so the tab stays within the 220 px width
             ' set in Load.
-            If wb.DocumentTitle.Length > "30" Then
+            If wb.DocumentTitle.Length > 30 Then
 
                 TabControl1.SelectedTab.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentTitle.Substring(0, 30) + "..."
 

@@ -168,8 +168,7 @@ Partial Public Class frmMain
     Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox1.KeyDown
         Try
 
-            ' Key value 13 is Enter.
-            If e.KeyValue = 13 Then
+            If e.KeyValue = Keys.Enter Then
                 SearchToolStripMenuItem.PerformClick()
             End If
             'Presssing enter searches the page
@@ -202,12 +201,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub BookmarksToolStripMenuItem_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles BookmarksToolStripMenuItem.DropDownItemClicked
-        Dim item As ToolStripItem = e.ClickedItem
-        Dim string1 As String = e.ClickedItem.Name
+        Dim itemName As String = e.ClickedItem.Name
         ' These four names are the fixed command items of the menu. Every other item is a saved
         ' bookmark whose text is its URL, so any new fixed item must be added to this list or it
         ' will be navigated to as a URL.
-        If string1 <> "tsMnuAddBookmarks" And string1 <> "tsMnuRemove" And string1 <> "tsMnuOpenNew" And string1 <> "tsMnuManualAdd" Then
+        If itemName <> "tsMnuAddBookmarks" And itemName <> "tsMnuRemove" And itemName <> "tsMnuOpenNew" And itemName <> "tsMnuManualAdd" Then
             wb.Navigate(e.ClickedItem.Text)
         End If
     End Sub
@@ -561,7 +559,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 25%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             ' Zoom acts on the first control of the selected tab, not on wb. If that control is
             ' not a WebBrowser, the cast throws and the catch skips the rest. ExecWB is late-bound
@@ -581,7 +578,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 50%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             ' Same steps as the 25% item, with 50 as the zoom percentage.
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
@@ -599,7 +595,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 75%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
 
@@ -616,7 +611,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 100%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
 
@@ -633,7 +627,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 150%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
 
@@ -650,7 +643,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 200%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
 
@@ -667,7 +659,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 400%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
 
@@ -687,7 +678,6 @@ Partial Public Class frmMain
         'Set the webbrowser to change to 125%
         Try
             'set the web browser
-            Dim axIWebBrowser As Object = Nothing 'postpone the setting of Com object.argh
             Dim axWebBrowser As Object
             ' Same steps as the other zoom items, with 125 as the zoom percentage.
             axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance

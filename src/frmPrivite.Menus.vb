@@ -31,16 +31,16 @@ Partial Public Class frmPrivite
             e.Cancel = True
             Dim adr As String = e.Url
             Dim tb As New TabPage
-            Dim wb As New exBrowser
+            Dim newBrowser As New exBrowser
             ' From here on, every handler that uses wb acts on this new tab's browser, not
             ' necessarily the tab the user was viewing.
-            Me.wb = wb
-            wb.Dock = DockStyle.Fill
+            Me.wb = newBrowser
+            newBrowser.Dock = DockStyle.Fill
             tb.Text = ""
-            tb.Controls.Add(wb)
+            tb.Controls.Add(newBrowser)
             Me.TabControl1.TabPages.Add(tb)
             Me.TabControl1.SelectedTab = tb
-            wb.Navigate2(adr)
+            newBrowser.Navigate2(adr)
             Me.i += 1
         End If
     End Sub
@@ -48,15 +48,15 @@ Partial Public Class frmPrivite
     Private Sub OpenLinkInANewTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenLinkInANewTabToolStripMenuItem.Click
         Try
             Dim tb As New TabPage
-            Dim wb As New exBrowser
+            Dim newBrowser As New exBrowser
             ' StatusText is read from the current browser before Me.wb is switched to the new one.
             ' It holds the URL of the hovered link. Reading it after the switch would read the
             ' new, empty browser.
-            wb.Navigate(Me.wb.StatusText)
+            newBrowser.Navigate(Me.wb.StatusText)
             ' From here on, every handler that uses wb acts on this new tab's browser.
-            Me.wb = wb
-            wb.Dock = DockStyle.Fill
-            tb.Controls.Add(wb)
+            Me.wb = newBrowser
+            newBrowser.Dock = DockStyle.Fill
+            tb.Controls.Add(newBrowser)
             Me.TabControl1.TabPages.Add(tb)
             Me.TabControl1.SelectedTab = tb
             Me.i += 1
@@ -138,7 +138,6 @@ Partial Public Class frmPrivite
         NotifyIcon1.ShowBalloonTip(1)
     End Sub
     Private Sub BookmarksToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles BookmarksToolStripMenuItem.DropDownItemClicked
-        Dim Source As ToolStripItem = e.ClickedItem
         ' The four command items have their own Click handlers and are skipped here. Any other
         ' item's text is taken as a URL. These names must match the designer names.
         Select Case e.ClickedItem.Name
@@ -379,11 +378,7 @@ Partial Public Class frmPrivite
 
     Private Sub EjectMyCDDrive(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EjectMyCDDriveToolStripMenuItem.Click
         Try
-            Dim s As String = "Set CDAudio Door Open Wait"
-            ' The string "0" is passed with a buffer length of 0, so no return text is written
-            ' into t.
-            Dim t As String = 0L
-            mciSendString(s, t, 0, 0)
+            mciSendString("Set CDAudio Door Open Wait", 0L, 0, 0)
         Catch ex As Exception
         End Try
     End Sub
@@ -413,13 +408,12 @@ Partial Public Class frmPrivite
     End Sub
     Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
+            Dim axWebBrowser As Object
             ' Zoom targets the selected tab's first control, which must be a WebBrowser. The other
             ' handlers use wb instead. ExecWB is called late-bound on the ActiveX instance, and
             ' the value is a percentage.
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 25, IntPtr.Zero)
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 25, IntPtr.Zero)
             ' The label changes only if ExecWB succeeded. An exception leaves the old text.
             ToolStripDropDownButton2.Text = "25%"
         Catch ex As Exception
@@ -428,10 +422,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 50, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 50, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "50%"
         Catch ex As Exception
         End Try
@@ -439,10 +432,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 75, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 75, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "75%"
         Catch ex As Exception
         End Try
@@ -450,10 +442,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem16.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 100, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 100, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "100%"
         Catch ex As Exception
         End Try
@@ -461,10 +452,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem17.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 150, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 150, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "150%"
         Catch ex As Exception
         End Try
@@ -472,10 +462,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem18.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 200, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 200, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "200%"
         Catch ex As Exception
         End Try
@@ -483,10 +472,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem19.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 400, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 400, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "400%"
         Catch ex As Exception
         End Try
@@ -497,10 +485,9 @@ Partial Public Class frmPrivite
 
     Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         Try
-            Dim pvaIn, pvaOut As Object
-            pvaIn = Nothing
-            pvaOut = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
-            pvaOut.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 125, IntPtr.Zero)
+            Dim axWebBrowser As Object
+            axWebBrowser = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance
+            axWebBrowser.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_PROMPTUSER, 125, IntPtr.Zero)
             ToolStripDropDownButton2.Text = "125%"
         Catch ex As Exception
         End Try

@@ -21,7 +21,7 @@ Public Class Page_Info
         Dim sPage As String
         Dim sHTML As String
         Dim sRequestString As String
-        Dim sPathName As String
+        Dim sHostName As String
 
         If lStartServer > 0 Then
             sServer = Mid(sInURL, lStartServer + 7)
@@ -34,10 +34,10 @@ Public Class Page_Info
         ' For "host/a/b" the slash is at 5, giving host "host" and path "/a/b". With no slash, the
         ' path defaults to "/".
         If lStartServer > 0 Then
-            sPathName = Mid(sServer, 1, lStartServer - 1)
+            sHostName = Mid(sServer, 1, lStartServer - 1)
             sPage = Mid(sServer, lStartServer)
         Else
-            sPathName = sServer
+            sHostName = sServer
             sPage = "/"
         End If
 
@@ -45,21 +45,21 @@ Public Class Page_Info
 
         ' HTTP/1.0 with Connection: Close makes the server close the socket after replying, and
         ' that close is what ends the receive loop.
-        sRequestString = "GET " + sPage + " HTTP/1.0" + vbCrLf + "Host: " + sPathName + vbCrLf + "Connection: Close" + vbCrLf + vbCrLf
+        sRequestString = "GET " + sPage + " HTTP/1.0" + vbCrLf + "Host: " + sHostName + vbCrLf + "Connection: Close" + vbCrLf + vbCrLf
 
         asciiEncoding = Encoding.ASCII
         Dim sendBytes() As Byte = asciiEncoding.GetBytes(sRequestString)
         Dim mysocket As Socket = Nothing
         Try
             Dim ipadd As IPAddress
-            Dim hostInfo As IPHostEntry = Dns.GetHostEntry(sPathName)
+            Dim hostInfo As IPHostEntry = Dns.GetHostEntry(sHostName)
             ipadd = hostInfo.AddressList(0)
             Dim remoteEP As IPEndPoint = New IPEndPoint(ipadd, cConnectTo)
             mysocket = New Socket(ipadd.AddressFamily, _
                 SocketType.Stream, ProtocolType.Tcp)
             mysocket.Connect(remoteEP)
             If mysocket.Connected = False Then
-                Return "Unable to connect to host: " + sPathName
+                Return "Unable to connect to host: " + sHostName
             Else
                 mysocket.Send(sendBytes, sendBytes.Length, SocketFlags.None)
                 bytesReceived = mysocket.Receive(recvBytes, recvBytes.Length, 0)
@@ -83,8 +83,7 @@ Public Class Page_Info
         Try
             ' Any exception, including one from reading the URL, is ignored so the window still
             ' opens.
-            Dim curURL As String = frmMain.wb.Url.ToString
-            Dim sData As String = OpenURL(curURL)
+            OpenURL(frmMain.wb.Url.ToString)
         Catch ex As Exception
 
         End Try

@@ -3,8 +3,6 @@ Imports Shell32
 
 Public Class frmHistory
 
-    Dim Selected As String
-
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Process.Start returns without waiting for rundll32, so the system may still be clearing
         ' history when the list is emptied. Entries can reappear if the list is rebuilt straight
@@ -34,14 +32,11 @@ Public Class frmHistory
         ' History is walked three levels down, and only items at the third level become rows in
         ' the list.
         For Each fi As FolderItem In hf.Items
-            Dim s1 = fi.Name
             For Each sfi As FolderItem In DirectCast(fi.GetFolder, Shell32.Folder).Items
-
-                Dim s2 = sfi.Name
 
                 ' Second-level entries named exactly "Computer" are skipped together with
                 ' everything under them.
-                If Not s2 = "Computer" Then
+                If Not sfi.Name = "Computer" Then
                     Dim shf As Shell32.Folder
                     shf = sfi.GetFolder
                     For Each item As FolderItem In shf.Items
@@ -74,12 +69,9 @@ Public Class frmHistory
         Dim hf As Folder
         hf = shl.NameSpace(ShellSpecialFolderConstants.ssfHISTORY)
         For Each fi As FolderItem In hf.Items
-            Dim s1 = fi.Name
             For Each sfi As FolderItem In DirectCast(fi.GetFolder, Shell32.Folder).Items
 
-                Dim s2 = sfi.Name
-
-                If Not s2 = "Computer" Then
+                If Not sfi.Name = "Computer" Then
                     Dim shf As Shell32.Folder
                     shf = sfi.GetFolder
                     For Each item As FolderItem In shf.Items
@@ -106,12 +98,9 @@ Public Class frmHistory
         Dim hf As Folder
         hf = shl.NameSpace(ShellSpecialFolderConstants.ssfHISTORY)
         For Each fi As FolderItem In hf.Items
-            Dim s1 = fi.Name
             For Each sfi As FolderItem In DirectCast(fi.GetFolder, Shell32.Folder).Items
 
-                Dim s2 = sfi.Name
-
-                If Not s2 = "Computer" Then
+                If Not sfi.Name = "Computer" Then
                     Dim shf As Shell32.Folder
                     shf = sfi.GetFolder
                     For Each item As FolderItem In shf.Items
@@ -139,12 +128,9 @@ Public Class frmHistory
         Dim hf As Folder
         hf = shl.NameSpace(ShellSpecialFolderConstants.ssfHISTORY)
         For Each fi As FolderItem In hf.Items
-            Dim s1 = fi.Name
             For Each sfi As FolderItem In DirectCast(fi.GetFolder, Shell32.Folder).Items
 
-                Dim s2 = sfi.Name
-
-                If Not s2 = "Computer" Then
+                If Not sfi.Name = "Computer" Then
                     Dim shf As Shell32.Folder
                     shf = sfi.GetFolder
                     For Each item As FolderItem In shf.Items

@@ -100,7 +100,7 @@ Partial Public Class frmMain
     ''' next time the box is clicked.
     ''' </summary>
     Private Sub AddressBar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddressBar.Click
-        'Suggestion for ComboBox.AutoSuggest mode
+        'Suggestion for the address bar's AutoSuggest mode
         If My.Settings.suggest = True Then
             AddressBar.AutoCompleteMode = AutoCompleteMode.Suggest
             AddressBar.AutoCompleteSource = AutoCompleteSource.HistoryList     'Auto Suggesting
@@ -125,7 +125,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StopLoading(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             wb.Stop()
 

@@ -87,7 +87,7 @@ Partial Public Class frmPrivite
         End Try
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StopLoading(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             wb.Stop()
         Catch ex As Exception

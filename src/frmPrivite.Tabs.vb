@@ -224,7 +224,7 @@ Partial Public Class frmPrivite
 
         ' The text box starts 1 px above the tab top and is 12 px narrower, which leaves
         ' room for the drawn "X".
-        Dim TextRect As New RectangleF(ItemRect.Left + 3, ItemRect.Y - 1, ItemRect.Width - 12, ItemRect.Height)
+        Dim TextRect As New RectangleF(ItemRect.Left + TAB_MARGIN, ItemRect.Y - 1, ItemRect.Width - 12, ItemRect.Height)
 
         e.Graphics.DrawImage(My.Resources.Resources.texture, ItemRect)
         e.Graphics.DrawString("X",
